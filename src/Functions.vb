@@ -133,6 +133,7 @@ ByVal lpFileName As String) As Integer
         If InStr(output_, "True") <> 0 Then
             Return True
         Else
+            last_error = output_
             Return False
         End If
     End Function
@@ -464,7 +465,7 @@ ByVal lpFileName As String) As Integer
                 Exit For
             End If
         Next
-        For t As Integer = 0 To Colors.Length - 1
+        For t As Integer = 0 To Sizes.Length - 1
             If Box.SelectionFont.Size.ToString = Sizes(t) Then
                 If Ibasesize <> Sizes(t) Then
                     text = text & "[size=" & Sizes(t).ToString & "]"
@@ -520,7 +521,7 @@ ByVal lpFileName As String) As Integer
 
             End If
             If Box.SelectionFont.Size.ToString <> ssize Then
-                For t As Integer = 0 To Colors.Length - 1
+                For t As Integer = 0 To Sizes.Length - 1
                     If Box.SelectionFont.Size.ToString = Sizes(t) Then
                         If bfontsizeset Then
                             text = text & "[/size]"
