@@ -53,21 +53,21 @@ Public Class frm_news
         Button2.Enabled = current_file <> "new"
     End Sub
 
-    Private Sub SetStyle(ByVal style As FontStyle)
+    Private Sub ToggleStyle(ByVal style As FontStyle)
         Dim font As Font = RichTextBox1.SelectionFont
         RichTextBox1.SelectionFont = New Font(font, font.Style Xor style)
     End Sub
 
     Private Sub Button_B_Click(sender As System.Object, e As System.EventArgs) Handles Button_B.Click
-        SetStyle(FontStyle.Bold)
+        ToggleStyle(FontStyle.Bold)
     End Sub
 
     Private Sub Button_I_Click(sender As System.Object, e As System.EventArgs) Handles Button_I.Click
-        SetStyle(FontStyle.Italic)
+        ToggleStyle(FontStyle.Italic)
     End Sub
 
     Private Sub Button_U_Click(sender As System.Object, e As System.EventArgs) Handles Button_U.Click
-        SetStyle(FontStyle.Underline)
+        ToggleStyle(FontStyle.Underline)
     End Sub
 
     Private Sub Button_Color_Click(sender As System.Object, e As System.EventArgs) Handles Button_Color.Click

@@ -1,0 +1,54 @@
+#!/bin/bash
+# ./run.sh build | start | test
+# build: the program, the stand-ins and the tests. start: the stand-ins, then the program.
+# test: the stand-ins and Xvfb, then the tests; all are stopped afterwards.
+set -e
+cd "$(dirname "$0")"
+ROOT=$PWD
+BIN=$ROOT/src/bin/Release
+export MONO_IOMAP=all BROWSER=$ROOT/stubs/browser/browser
+
+build() {
+    dotnet build -nologo -v q -c Release src/AutomatikWebpageKonfig.vbproj
+    dotnet build -nologo -v q -c Release -o "$BIN/stubs" stubs/server/Server.vbproj
+    dotnet build -nologo -v q -c Release -o "$BIN/Nvu" stubs/nvu/Nvu.vbproj
+    gcc -shared -fPIC -O2 -o "$BIN/libkernel32.so" stubs/kernel32/kernel32.c
+}
+
+# The portal's name is pointed at this machine (shared/site-protocol.md); each run works on a copy
+# of stubs/data.
+stubs_up() {
+    grep -q "awk.example" /etc/hosts || echo "127.0.0.1 awk.example" >> /etc/hosts
+    export AWK_WORK=$(mktemp -d /tmp/awk-site.XXXXXX)
+    cp -r stubs/data/. "$AWK_WORK"
+    mono "$BIN/stubs/Server.exe" "$AWK_WORK" > "$AWK_WORK.server.log" 2>&1 &
+    SERVER_PID=$!
+    /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 21 -w -d "$AWK_WORK/www" -u awkftp -P ftp123 > "$AWK_WORK.ftp.log" 2>&1 &
+    FTP_PID=$!
+    trap 'kill $SERVER_PID $FTP_PID ${XVFB_PID:-} 2>/dev/null; rm -rf "$AWK_WORK"' EXIT
+    for i in $(seq 50); do
+        curl -s -o /dev/null http://localhost/awk/settings.ini && (echo > /dev/tcp/127.0.0.1/21) 2>/dev/null && return
+        sleep 0.2
+    done
+    echo "stand-ins did not start" >&2; exit 1
+}
+
+case "$1" in
+    build) build ;;
+    start)
+        build
+        stubs_up
+        mono "$BIN/AutomatikWebpageKonfig.exe" ;;
+    test)
+        build
+        dotnet build -nologo -v q -c Release tests/AutomatikWebpageKonfig.Tests.vbproj
+        cp -r "$BIN/libkernel32.so" "$BIN/Nvu" tests/bin/Release/
+        if [ -z "$DISPLAY" ]; then
+            Xvfb :97 -screen 0 1280x1024x24 > /dev/null 2>&1 &
+            XVFB_PID=$!
+            export DISPLAY=:97
+        fi
+        stubs_up
+        mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow ;;
+    *) echo "usage: ./run.sh build | start | test" >&2; exit 2 ;;
+esac

@@ -1,0 +1,175 @@
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program as its entry point does (My.MyApplication, main form frm_login) on a thread of
+''' its own, and lets a test act on its forms there. Message boxes and dialogs are answered by the
+''' test: Act returns once its action has finished or has opened a new modal window.
+''' </summary>
+Public Class Program
+    Implements IDisposable
+
+    Public Shared ReadOnly Work As String = Environment.GetEnvironmentVariable("AWK_WORK")
+    Public Shared ReadOnly Site As String = Path.Combine(Work, "www", "awk")
+    Private anchor As Control
+    Private ReadOnly thread As Thread
+    Private ReadOnly pending As New List(Of ManualResetEventSlim)
+    Private failure As Exception
+
+    Public Sub New()
+        Dim ready As New ManualResetEventSlim()
+        thread = New Thread(Sub()
+                                anchor = New Control()
+                                anchor.CreateControl()
+                                AddHandler Application.ThreadException, Sub(s, e) failure = e.Exception
+                                ready.Set()
+                                AppDomain.CurrentDomain.ExecuteAssembly(GetType(Automatik_Webpage_Konfig.frm_login).Assembly.Location)
+                            End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.IsBackground = True
+        thread.Start()
+        ready.Wait()
+        WaitFor(Function() Form("frm_login") IsNot Nothing)
+    End Sub
+
+    Public Shared Function Forms() As Form()
+        Return Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso Not f.IsDisposed).ToArray()
+    End Function
+
+    Public Function Form(ByVal name As String) As Form
+        Return Forms().FirstOrDefault(Function(f) f.Name = name)
+    End Function
+
+    Public Function Ctl(ByVal formName As String, ByVal name As String) As Object
+        Return Form(formName).Controls.Find(name, True)(0)
+    End Function
+
+    Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 30)
+        Dim until As Date = Date.Now.AddSeconds(seconds)
+        Do Until condition()
+            If Date.Now > until Then Throw New TimeoutException("waited in vain; open: " & String.Join(", ", Forms().Select(Function(f) f.Name & " '" & f.Text & "'")))
+            Thread.Sleep(50)
+        Loop
+    End Sub
+
+    Private Shared Function Modals() As Form()
+        Return Forms().Where(Function(f) f.Modal).ToArray()
+    End Function
+
+    ''' <summary>Reads a value on the program's thread.</summary>
+    Public Function Read(Of T)(ByVal getter As Func(Of T)) As T
+        Return CType(anchor.Invoke(getter), T)
+    End Function
+
+    Public Sub Act(ByVal action As Action)
+        Dim before() As Form = Modals()
+        Dim done As New ManualResetEventSlim()
+        pending.Add(done)
+        anchor.BeginInvoke(New MethodInvoker(Sub()
+                                                 Try
+                                                     action()
+                                                 Catch ex As Exception
+                                                     failure = ex
+                                                 Finally
+                                                     done.Set()
+                                                 End Try
+                                             End Sub))
+        WaitFor(Function() done.IsSet OrElse Modals().Except(before).Any())
+        Check()
+    End Sub
+
+    Public Sub Click(ByVal formName As String, ByVal name As String)
+        Act(Sub() CType(Ctl(formName, name), Button).PerformClick())
+    End Sub
+
+    ''' <summary>Raises a control's Click event, as for a picture box or label.</summary>
+    Public Sub ClickOn(ByVal formName As String, ByVal name As String)
+        Act(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ctl(formName, name), New Object() {EventArgs.Empty}))
+    End Sub
+
+    Public Sub SetText(ByVal formName As String, ByVal name As String, ByVal text As String)
+        Act(Sub() Ctl(formName, name).Text = text)
+    End Sub
+
+    Public Sub Choose(ByVal formName As String, ByVal name As String, ByVal item As String)
+        Act(Sub()
+                Dim list As Object = Ctl(formName, name)
+                list.SelectedIndex = list.Items.IndexOf(item)
+            End Sub)
+    End Sub
+
+    Public Function Text(ByVal formName As String, ByVal name As String) As String
+        Return Read(Function() CStr(Ctl(formName, name).Text))
+    End Function
+
+    Public Function Items(ByVal formName As String, ByVal name As String) As String()
+        Return Read(Function() CType(Ctl(formName, name).Items, IList).Cast(Of Object).Select(Function(o) o.ToString()).ToArray())
+    End Function
+
+    Private Shared Function Window(ByVal typeName As String) As Form
+        Dim found As Form = Nothing
+        WaitFor(Function()
+                    found = Forms().FirstOrDefault(Function(f) f.GetType().Name = typeName)
+                    Return found IsNot Nothing
+                End Function)
+        Return found
+    End Function
+
+    ''' <summary>Answers the open file dialog with the given files.</summary>
+    Public Sub PickFiles(ByVal ParamArray files() As String)
+        Dim found As Form = Window("DialogForm")
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim dialog As Object = found.GetType().GetField("owner", flags).GetValue(found)
+        GetType(FileDialog).GetField("fileNames", flags).SetValue(dialog, files)
+        Act(Sub() found.DialogResult = DialogResult.OK)
+    End Sub
+
+    ''' <summary>Waits for a message box, answers it and returns its caption and text.</summary>
+    Public Function Box(Optional ByVal answer As DialogResult = DialogResult.OK) As String
+        Dim found As Form = Window("MessageBoxForm")
+        Dim message As String = found.Text & ": " & CStr(found.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(found))
+        Act(Sub() found.DialogResult = answer)
+        Return message
+    End Function
+
+    ''' <summary>Waits until every action started so far has finished.</summary>
+    Public Sub Idle()
+        WaitFor(Function() pending.All(Function(p) p.IsSet))
+        Check()
+    End Sub
+
+    Private Sub Check()
+        If failure IsNot Nothing Then
+            Dim ex As Exception = failure
+            failure = Nothing
+            Throw New Exception("the program failed: " & ex.ToString(), ex)
+        End If
+    End Sub
+
+    Public Sub Login(ByVal domain As String, ByVal user As String, ByVal password As String)
+        SetText("frm_login", "txt_domain", domain)
+        SetText("frm_login", "txt_user", user)
+        SetText("frm_login", "txt_psw", password)
+        Click("frm_login", "btn_login")
+    End Sub
+
+    ''' <summary>Logs in as the sample account with every feature and opens a form from frm_select.</summary>
+    Public Sub Open(ByVal button As String, ByVal formName As String)
+        Login("localhost", "max", "geheim")
+        WaitFor(Function() Form("frm_select") IsNot Nothing)
+        Click("frm_select", button)
+        WaitFor(Function() Form(formName) IsNot Nothing)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            anchor.BeginInvoke(New MethodInvoker(Sub() Application.ExitThread()))
+            thread.Join(10000)
+        Catch
+        End Try
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            Try : f.Invoke(New MethodInvoker(AddressOf f.Dispose)) : Catch : End Try
+        Next
+    End Sub
+End Class
