@@ -25,7 +25,7 @@ stubs_up() {
     SERVER_PID=$!
     /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 21 -w -d "$AWK_WORK/www" -u awkftp -P ftp123 > "$AWK_WORK.ftp.log" 2>&1 &
     FTP_PID=$!
-    trap 'kill $SERVER_PID $FTP_PID ${XVFB_PID:-} 2>/dev/null; rm -rf "$AWK_WORK"' EXIT
+    trap 'kill $SERVER_PID $FTP_PID ${XVFB_PID:-} 2>/dev/null; rm -rf "$AWK_WORK" "$AWK_WORK".*.log' EXIT
     for i in $(seq 50); do
         curl -s -o /dev/null http://localhost/awk/settings.ini && (echo > /dev/tcp/127.0.0.1/21) 2>/dev/null && return
         sleep 0.2
@@ -49,6 +49,6 @@ case "$1" in
             export DISPLAY=:97
         fi
         stubs_up
-        mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow ;;
+        mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow "${@:2}" ;;
     *) echo "usage: ./run.sh build | start | test" >&2; exit 2 ;;
 esac

@@ -132,7 +132,7 @@ Public Class frm_inhalte
             For Each s As String In dialog.FileNames
                 dateiname = Convert.ToString(s)
                 If explode_end(".", dateiname) = "html" Then
-                    Dim dateiname_include As String = CType(explode_end("\", dateiname), String)
+                    Dim dateiname_include As String = System.IO.Path.GetFileName(dateiname)
                     dateiname_include = CType(explode_vorend(".", dateiname_include), String)
                     MsgBox(postupload_url)
                     Try
@@ -310,8 +310,10 @@ Public Class frm_inhalte
             ' A trailing backslash is forced so that "C:\data" does not match "C:\data2\x".
             ' GetFullPath resolves ".." first. For example, "..\x.txt" inside C:\app\data becomes
             ' C:\app\x.txt and fails the check.
-            Dim basePath As String = System.IO.Path.GetFullPath(folder).TrimEnd("\"c) & "\"
-            Dim fullPath As String = System.IO.Path.GetFullPath(System.IO.Path.Combine(folder, name))
+            ' Backslashes become the system's separator first, so the check also holds where it is "/".
+            Dim sep As Char = System.IO.Path.DirectorySeparatorChar
+            Dim basePath As String = System.IO.Path.GetFullPath(folder.Replace("\"c, sep)).TrimEnd(sep) & sep
+            Dim fullPath As String = System.IO.Path.GetFullPath(System.IO.Path.Combine(folder, name).Replace("\"c, sep))
             ' The comparison ignores case, like Windows paths.
             Return fullPath.StartsWith(basePath, StringComparison.OrdinalIgnoreCase)
         Catch ex As Exception
@@ -408,7 +410,10 @@ Public Class frm_inhalte
                 myEncoderParameters.Param(0) = New System.Drawing.Imaging.EncoderParameter(System.Drawing.Imaging.Encoder.Quality, 90L)
                 ' GetImageEncoders is indexed by position. Index 1 is used as the JPEG encoder,
                 ' which matches the order of GDI+'s built-in codecs (BMP, JPEG, GIF, TIFF, PNG).
-                image_fromFile.Save(PicFile, JpgEncoder(1), myEncoderParameters)
+                ' Saved through a FileStream, which takes the backslash path on every system.
+                Using PicStream As New IO.FileStream(PicFile, IO.FileMode.Create)
+                    image_fromFile.Save(PicStream, JpgEncoder(1), myEncoderParameters)
+                End Using
 
                 ' Neues Bild hochladen
                 Try
@@ -564,6 +569,8 @@ Public Class frm_inhalte
     End Sub
 
     Private Sub ComboMenu_1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboMenu_1.SelectedIndexChanged
+        ' Removing the selected item raises this event with no selection under Mono (not on Windows).
+        If ComboMenu_1.SelectedIndex < 0 Then Exit Sub
 
         ComboMenu_2.Items.Clear()
 
@@ -674,6 +681,8 @@ Public Class frm_inhalte
     End Sub
 
     Private Sub ComboMenu_2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboMenu_2.SelectedIndexChanged
+        ' As for ComboMenu_1: a removal under Mono raises this event with no selection.
+        If ComboMenu_2.SelectedIndex < 0 Then Exit Sub
         If ComboMenu_2.Text <> "" And ComboMenu_2.SelectedIndex < ComboMenu_2a.Items.Count Then
             Button_Menu2_up.Enabled = True
             Button_Menu2_down.Enabled = True

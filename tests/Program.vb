@@ -79,13 +79,16 @@ Public Class Program
         Check()
     End Sub
 
+    ''' <summary>Clicks a button as a user would, or raises the Click event of another control.</summary>
     Public Sub Click(ByVal formName As String, ByVal name As String)
-        Act(Sub() CType(Ctl(formName, name), Button).PerformClick())
-    End Sub
-
-    ''' <summary>Raises a control's Click event, as for a picture box or label.</summary>
-    Public Sub ClickOn(ByVal formName As String, ByVal name As String)
-        Act(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ctl(formName, name), New Object() {EventArgs.Empty}))
+        Act(Sub()
+                Dim target As Control = Ctl(formName, name)
+                If TypeOf target Is Button Then
+                    CType(target, Button).PerformClick()
+                Else
+                    GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
+                End If
+            End Sub)
     End Sub
 
     Public Sub SetText(ByVal formName As String, ByVal name As String, ByVal text As String)
@@ -122,6 +125,7 @@ Public Class Program
         Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim dialog As Object = found.GetType().GetField("owner", flags).GetValue(found)
         GetType(FileDialog).GetField("fileNames", flags).SetValue(dialog, files)
+        GetType(FileDialog).GetField("disable_form_closed_event", flags).SetValue(dialog, True)
         Act(Sub() found.DialogResult = DialogResult.OK)
     End Sub
 

@@ -22,6 +22,7 @@ Module Server
         Console.WriteLine("stub server: portal " & portal & ", site " & site)
         Do
             Dim ctx As HttpListenerContext = listener.GetContext()
+            Console.WriteLine(ctx.Request.HttpMethod & " " & ctx.Request.Url.ToString())
             Try
                 Dim query = HttpUtility.ParseQueryString(If(ctx.Request.Url.Query, ""), utf8)
                 If ctx.Request.Url.Host = "awk.example" Then
