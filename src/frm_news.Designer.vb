@@ -133,6 +133,7 @@ Partial Class frm_news
         Me.RichTextBox1.Size = New System.Drawing.Size(420, 180)
         Me.RichTextBox1.TabIndex = 3
         Me.RichTextBox1.Font = New System.Drawing.Font("Arial", 12!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.RichTextBox1.ForeColor = System.Drawing.Color.Black
         Me.RichTextBox1.Name = "RichTextBox1"
         '
         'Button2

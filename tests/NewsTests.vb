@@ -96,6 +96,7 @@ Public Class NewsTests
     Public Sub ConvertToBBCodeTagsEachStyleAndClosesOpenTags()
         Using box As New RichTextBox()
             box.Font = New Font(box.Font.FontFamily, 12)
+            box.ForeColor = Color.Black
             box.Text = "abcdef"
             box.Select(0, 1) : box.SelectionFont = New Font(box.Font, FontStyle.Italic)
             box.Select(1, 1) : box.SelectionFont = New Font(box.Font, FontStyle.Underline)
@@ -103,7 +104,7 @@ Public Class NewsTests
             box.Select(3, 1) : box.SelectionFont = New Font(box.Font.FontFamily, 13)
             box.Select(4, 2) : box.SelectionFont = New Font(box.Font.FontFamily, 24, FontStyle.Bold)
             ' d is 13 pt, a size outside Sizes: it gets no tag.
-            Assert.Equal("[i]a[u][/i]b[/u][color=blue]cd[b][size=24]ef[/b][/size]", ConvertToBBCode(box))
+            Assert.Equal("[i]a[u][/i]b[/u][color=blue]c[/color]d[b][size=24]ef[/b][/size]", ConvertToBBCode(box))
         End Using
     End Sub
 End Class

@@ -1,0 +1,148 @@
+Imports Automatik_Webpage_Konfig
+
+Public Class LinksTests
+    Private Shared ReadOnly Links As String = Path.Combine(Program.Site, "quicklinks")
+
+    Private Shared Function LinkFile(ByVal address As String) As String
+        Return Path.Combine(Links, Convert.ToBase64String(Text.Encoding.UTF8.GetBytes(address)) & ".dsc")
+    End Function
+
+    <Fact>
+    Public Sub ListsAddsChangesAndDeletesQuickLinks()
+        Using app As New Program()
+            app.Open("Button4", "frm_links")
+            Assert.Equal({"http://www.example.org", "- - - - - - - - - - - - - - - -", "Neuer Quick-Link"}, app.Items("frm_links", "ComboLinks"))
+            app.Choose("frm_links", "ComboLinks", "http://www.example.org")
+            Assert.Equal("Beispielseite", app.Text("frm_links", "TextBox_Desc"))
+
+            app.Choose("frm_links", "ComboLinks", "Neuer Quick-Link")
+            app.SetText("frm_links", "TextBox_Url", "http://neu.example")
+            app.SetText("frm_links", "TextBox_Desc", "Neu")
+            app.Click("frm_links", "Button1")
+            Assert.Equal("Neu", File.ReadAllText(LinkFile("http://neu.example")))
+
+            app.Choose("frm_links", "ComboLinks", "http://neu.example")
+            app.SetText("frm_links", "TextBox_Url", "http://anders.example")
+            app.Click("frm_links", "Button1")
+            Assert.Equal("Neu", File.ReadAllText(LinkFile("http://anders.example")))
+            Assert.False(File.Exists(LinkFile("http://neu.example")))
+
+            app.Choose("frm_links", "ComboLinks", "http://anders.example")
+            app.Click("frm_links", "Button2")
+            app.Box(DialogResult.Yes)
+            app.Idle()
+            Assert.False(File.Exists(LinkFile("http://anders.example")))
+            Assert.Equal({"http://www.example.org", "- - - - - - - - - - - - - - - -", "Neuer Quick-Link"}, app.Items("frm_links", "ComboLinks"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaysWhenThereAreNoQuickLinks()
+        Dim moved As String = Links & ".weg"
+        Directory.Move(Links, moved)
+        Try
+            Using app As New Program()
+                app.Login("localhost", "max", "geheim")
+                Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing)
+                app.Click("frm_select", "Button4")
+                Assert.StartsWith("Login fehlgeschlagen!: Keine Quicklinks gefunden!", app.Box())
+            End Using
+        Finally
+            Directory.Move(moved, Links)
+        End Try
+    End Sub
+End Class
+
+Public Class ServersetTests
+    Private Shared ReadOnly Ini As String = Path.Combine(Program.Site, "settings.ini")
+
+    <Fact>
+    Public Sub ShowsAndSavesOnlyTheChangedSettings()
+        Dim before As String = File.ReadAllText(Ini)
+        Try
+            Using app As New Program()
+                app.Open("Button7", "frm_serverset")
+                Assert.Equal("Musterseite", app.Text("frm_serverset", "ini_page_title"))
+                Assert.Equal("Muster GmbH" & vbNewLine & "Musterweg 1", app.Text("frm_serverset", "ini_page_kontakt_inhaber"))
+                Assert.True(app.Read(Function() CType(app.Ctl("frm_serverset", "ini_page_counter_total"), CheckBox).Checked))
+                app.SetText("frm_serverset", "ini_page_title", "Neuer Titel")
+                app.SetText("frm_serverset", "ini_page_gb_psw", "geheim2")
+                Assert.Equal(Color.Blue, app.Read(Function() CType(app.Ctl("frm_serverset", "ini_page_title"), Control).ForeColor))
+                app.Click("frm_serverset", "Button1")
+                Assert.StartsWith("Einstellungen übertragen!", app.Box())
+                Assert.Equal(before.Replace("page_title=Musterseite", "page_title=Neuer Titel").Replace("page_gb_psw=gast123", "page_gb_psw=geheim2"), File.ReadAllText(Ini))
+                Assert.Contains("awk_id=1;awk_user=max;awk_realname=Max Muster;awk_psw=geheim;awk_domain=localhost;awk_gbpsw=geheim2;", File.ReadAllText(Path.Combine(Program.Work, "portal", "accounts.txt")))
+                app.Act(Sub() app.Form("frm_serverset").Close())
+                Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing)
+                app.Click("frm_select", "Button7")
+                Program.WaitFor(Function() app.Form("frm_serverset") IsNot Nothing)
+                Assert.Equal("Neuer Titel", app.Text("frm_serverset", "ini_page_title"))
+            End Using
+        Finally
+            File.WriteAllText(Ini, before)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AsksBeforeClosingWithUnsavedChanges()
+        Using app As New Program()
+            app.Open("Button7", "frm_serverset")
+            app.SetText("frm_serverset", "ini_page_name", "Anders")
+            app.Act(Sub() app.Form("frm_serverset").Close())
+            Assert.StartsWith("Nicht gespeichert!", app.Box(DialogResult.No))
+            app.Idle()
+            Assert.NotNull(app.Form("frm_serverset"))
+            app.Act(Sub() app.Form("frm_serverset").Close())
+            app.Box(DialogResult.Yes)
+            Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing)
+            Assert.Null(app.Form("frm_serverset"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ServerButtonsReportTheStandInsAnswers()
+        Directory.CreateDirectory(Path.Combine(Program.Site, "thumbs"))
+        File.WriteAllText(Path.Combine(Program.Site, "thumbs", "alt.jpg"), "x")
+        Using app As New Program()
+            app.Open("Button7", "frm_serverset")
+            app.Click("frm_serverset", "Button2")
+            Assert.Matches("^Auf den Server sind bereits [0-9.]+MB von 50MB belegt\.$", app.Text("frm_serverset", "Label20"))
+            app.Click("frm_serverset", "Button3")
+            app.Box(DialogResult.Yes)
+            Assert.StartsWith("Vorgang erfolgreich!", app.Box())
+            app.Click("frm_serverset", "Button4")
+            app.Box(DialogResult.Yes)
+            Assert.StartsWith("Vorgang nicht erfolgreich!", app.Box())
+            Assert.True(app.Read(Function() CType(app.Ctl("frm_serverset", "Button5"), Control).Enabled))
+            app.Click("frm_serverset", "Button5")
+            Assert.StartsWith("Vorgang erfolgreich!", app.Box())
+            Assert.Contains("urlaub|index.php?s=gallery&album=urlaub", File.ReadAllText(Path.Combine(Program.Site, "menu", "gallery.dst")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SiteWithoutSettingsReturnsToTheSelectionScreen()
+        File.Move(Ini, Ini & ".weg")
+        Try
+            Using app As New Program()
+                app.Open("Button7", "frm_serverset")
+                Assert.StartsWith("Keine INI empfangen!", app.Box())
+                Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing AndAlso app.Form("frm_serverset") Is Nothing)
+            End Using
+        Finally
+            File.Move(Ini & ".weg", Ini)
+        End Try
+    End Sub
+End Class
+
+Public Class KalenderTests
+    <Fact>
+    Public Sub OpensTheSitesCalendarAndReturns()
+        Using app As New Program()
+            app.Open("Button8", "frm_kalender")
+            Assert.Contains("<h1>Termine</h1>", OpenURL("http://localhost/awk/awk.php?mode=kalender"))
+            app.Act(Sub() app.Form("frm_kalender").Close())
+            Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing)
+        End Using
+    End Sub
+End Class
