@@ -2,16 +2,16 @@
 # ./run.sh build | start | test
 # build: the program, the stand-ins and the tests. start: the stand-ins, then the program.
 # test: the stand-ins and Xvfb, then the tests; all are stopped afterwards.
-set -e
+set -e -o pipefail
 cd "$(dirname "$0")"
 ROOT=$PWD
 BIN=$ROOT/src/bin/Release
 export MONO_IOMAP=all BROWSER=$ROOT/stubs/browser/browser
 
 build() {
-    dotnet build -nologo -v q -c Release src/AutomatikWebpageKonfig.vbproj
-    dotnet build -nologo -v q -c Release -o "$BIN/stubs" stubs/server/Server.vbproj
-    dotnet build -nologo -v q -c Release -o "$BIN/Nvu" stubs/nvu/Nvu.vbproj
+    dotnet build -nologo -v q -clp:NoSummary -c Release src/AutomatikWebpageKonfig.vbproj
+    dotnet build -nologo -v q -clp:NoSummary -c Release -o "$BIN/stubs" stubs/server/Server.vbproj
+    dotnet build -nologo -v q -clp:NoSummary -c Release -o "$BIN/Nvu" stubs/nvu/Nvu.vbproj
     gcc -shared -fPIC -O2 -o "$BIN/libkernel32.so" stubs/kernel32/kernel32.c
 }
 
@@ -33,22 +33,31 @@ stubs_up() {
     echo "stand-ins did not start" >&2; exit 1
 }
 
+# Without a display, the program gets a virtual one (Xvfb).
+display_up() {
+    if [ -z "$DISPLAY" ]; then
+        Xvfb :97 -screen 0 1280x1024x24 > /dev/null 2>&1 &
+        XVFB_PID=$!
+        export DISPLAY=:97
+        echo "virtual display $DISPLAY"
+    fi
+}
+
 case "$1" in
     build) build ;;
     start)
         build
+        display_up
         stubs_up
         mono "$BIN/AutomatikWebpageKonfig.exe" ;;
     test)
         build
-        dotnet build -nologo -v q -c Release tests/AutomatikWebpageKonfig.Tests.vbproj
+        dotnet build -nologo -v q -clp:NoSummary -c Release tests/AutomatikWebpageKonfig.Tests.vbproj
         cp -r "$BIN/libkernel32.so" "$BIN/Nvu" tests/bin/Release/
-        if [ -z "$DISPLAY" ]; then
-            Xvfb :97 -screen 0 1280x1024x24 > /dev/null 2>&1 &
-            XVFB_PID=$!
-            export DISPLAY=:97
-        fi
+        display_up
         stubs_up
-        mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow "${@:2}" ;;
+        mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow "${@:2}" | tee "$AWK_WORK.test.log"
+        # The runner's totals as a plain closing line.
+        sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/echo "tests: $((\1-\2-\3)) passed, $((\2+\3)) failed"/p' "$AWK_WORK.test.log" | sh ;;
     *) echo "usage: ./run.sh build | start | test" >&2; exit 2 ;;
 esac
