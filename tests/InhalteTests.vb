@@ -46,11 +46,13 @@ Public Class InhalteTests
             Assert.True(File.Exists(local & ".bak"))
             Assert.Contains("angebot.html", app.Items("frm_inhalte", "ComboBox1"))
 
+            File.WriteAllText(Path.Combine(Content, "angebot.html.txt"), "Angebot")
             app.Choose("frm_inhalte", "ComboBox1", "angebot.html")
             app.Click("frm_inhalte", "Button4")
             app.Box(DialogResult.Yes)
             app.Idle()
             Assert.False(File.Exists(Path.Combine(Content, "angebot.html")))
+            Assert.False(File.Exists(Path.Combine(Content, "angebot.html.txt")))
             Assert.DoesNotContain("angebot.html", app.Items("frm_inhalte", "ComboBox1"))
         End Using
     End Sub
