@@ -376,7 +376,7 @@ Public Class frm_inhalte
 
                 ' Bild laden
                 Dim image_fromFile As System.Drawing.Image
-                Dim filename As String = CType(ReplaceForWeb(CType(explode_vorend(".", CType(explode_end("\", CType(GetTimestamp(Date.Now), String) & image_name), String)), String)), String)
+                Dim filename As String = CType(ReplaceForWeb(CType(explode_vorend(".", System.IO.Path.GetFileName(CType(GetTimestamp(Date.Now), String) & image_name)), String)), String)
 
                 image_fromFile = System.Drawing.Image.FromFile(image_name)
                 mkdir_r(AppPath & "\data")
@@ -494,7 +494,7 @@ Public Class frm_inhalte
                     ' The upload name is the file's base name plus "_" and a timestamp before the
                     ' extension. For example, "Plan.pdf" becomes "Plan_<timestamp>.pdf" after
                     ' ReplaceForWeb.
-                    Dim hochend_name As String = CType(ReplaceForWeb(CType(explode_vorend(".", CType(explode_end("\", dateiname), String)) & "_" & GetTimestamp(Date.Now), String)) & "." & explode_end(".", dateiname), String)
+                    Dim hochend_name As String = CType(ReplaceForWeb(CType(explode_vorend(".", System.IO.Path.GetFileName(dateiname)) & "_" & GetTimestamp(Date.Now), String)) & "." & explode_end(".", dateiname), String)
 
                     'Upload files
                     Try

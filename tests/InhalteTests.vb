@@ -82,11 +82,11 @@ Public Class InhalteTests
 
     <Fact>
     Public Sub UploadsReplacesAndDeletesFiles()
-        Dim photo As String = Path.Combine(Path.GetTempPath(), "foto.jpg")
+        Dim photo As String = Path.Combine(Path.GetTempPath(), "Rote Sonne.jpg")
         Using bmp As New Bitmap(1000, 500)
             bmp.Save(photo, Imaging.ImageFormat.Jpeg)
         End Using
-        Dim doc As String = Path.Combine(Path.GetTempPath(), "plan.pdf")
+        Dim doc As String = Path.Combine(Path.GetTempPath(), "Preisliste 2027.pdf")
         File.WriteAllText(doc, "%PDF plan")
         Dim before() As String = Directory.GetFiles(Path.Combine(Content, "b"))
         Using app As New Program()
@@ -96,6 +96,8 @@ Public Class InhalteTests
             app.PickFiles(photo)
             app.Idle()
             Dim picture As String = Directory.GetFiles(Path.Combine(Content, "b")).Except(before).Single()
+            Assert.Matches("^Rote_Sonne_[0-9]+\.jpg$", Path.GetFileName(picture))
+            Assert.Contains(Path.GetFileName(picture), app.Items("frm_inhalte", "ListImg"))
             Using uploaded As Image = Image.FromFile(picture)
                 Assert.Equal(300, uploaded.Width)
                 Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, uploaded.RawFormat.Guid)
@@ -106,7 +108,7 @@ Public Class InhalteTests
             app.PickFiles(doc)
             app.Idle()
             Dim uploaded_doc As String = Directory.GetFiles(Path.Combine(Content, "b")).Except(before).Single(Function(f) f.EndsWith(".pdf"))
-            Assert.Matches("_plan_[0-9]+\.pdf$", uploaded_doc)
+            Assert.Matches("^Preisliste_2027_[0-9]+\.pdf$", Path.GetFileName(uploaded_doc))
             Assert.Contains(Path.GetFileName(uploaded_doc), app.Items("frm_inhalte", "ListImg"))
 
             File.WriteAllText(doc, "%PDF neu")
