@@ -13,6 +13,7 @@ build() {
     dotnet build -nologo -v q -clp:NoSummary -c Release -o "$BIN/stubs" stubs/server/Server.vbproj
     dotnet build -nologo -v q -clp:NoSummary -c Release -o "$BIN/Nvu" stubs/nvu/Nvu.vbproj
     gcc -shared -fPIC -O2 -o "$BIN/libkernel32.so" stubs/kernel32/kernel32.c
+    gcc -shared -fPIC -O2 -o "$BIN/libopen-url.so" stubs/browser/open-url.c
 }
 
 # The portal's name is pointed at this machine (shared/site-protocol.md); each run works on a copy
@@ -49,14 +50,14 @@ case "$1" in
         build
         display_up
         stubs_up
-        mono "$BIN/AutomatikWebpageKonfig.exe" ;;
+        LD_PRELOAD="$BIN/libopen-url.so" mono "$BIN/AutomatikWebpageKonfig.exe" ;;
     test)
         build
         dotnet build -nologo -v q -clp:NoSummary -c Release tests/AutomatikWebpageKonfig.Tests.vbproj
         cp -r "$BIN/libkernel32.so" "$BIN/Nvu" tests/bin/Release/
         display_up
         stubs_up
-        mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow "${@:2}" | tee "$AWK_WORK.test.log"
+        LD_PRELOAD="$BIN/libopen-url.so" mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow "${@:2}" | tee "$AWK_WORK.test.log"
         # The runner's totals as a plain closing line.
         sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/echo "tests: $((\1-\2-\3)) passed, $((\2+\3)) failed"/p' "$AWK_WORK.test.log" | sh ;;
     *) echo "usage: ./run.sh build | start | test" >&2; exit 2 ;;
