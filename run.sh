@@ -57,8 +57,10 @@ case "$1" in
         cp -r "$BIN/libkernel32.so" "$BIN/Nvu" tests/bin/Release/
         display_up
         stubs_up
-        LD_PRELOAD="$BIN/libopen-url.so" mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow "${@:2}" | tee "$AWK_WORK.test.log"
-        # The runner's totals as a plain closing line.
-        sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/echo "tests: $((\1-\2-\3)) passed, $((\2+\3)) failed"/p' "$AWK_WORK.test.log" | sh ;;
+        status=0
+        LD_PRELOAD="$BIN/libopen-url.so" mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow "${@:2}" | tee "$AWK_WORK.test.log" || status=$?
+        # The runner's totals as a plain closing line, failures included.
+        sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/echo "tests: $((\1-\2-\3)) passed, $((\2+\3)) failed"/p' "$AWK_WORK.test.log" | sh
+        exit $status ;;
     *) echo "usage: ./run.sh build | start | test" >&2; exit 2 ;;
 esac

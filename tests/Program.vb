@@ -24,7 +24,16 @@ Public Class Program
                                 anchor.CreateControl()
                                 AddHandler Application.ThreadException, Sub(s, e) failure = e.Exception
                                 ready.Set()
-                                AppDomain.CurrentDomain.ExecuteAssembly(GetType(Automatik_Webpage_Konfig.frm_login).Assembly.Location)
+                                Try
+                                    AppDomain.CurrentDomain.ExecuteAssembly(GetType(Automatik_Webpage_Konfig.frm_login).Assembly.Location)
+                                Finally
+                                    ' Forms that the program opened after its loop was told to quit
+                                    ' go with the thread, on the thread that made them.
+                                    For Each f As Form In Forms(visibleOnly:=False).Where(Function(x) Not x.InvokeRequired)
+                                        f.Dispose()
+                                    Next
+                                    anchor.Dispose()
+                                End Try
                             End Sub)
         thread.SetApartmentState(ApartmentState.STA)
         thread.IsBackground = True
@@ -33,8 +42,13 @@ Public Class Program
         WaitFor(Function() Form("frm_login") IsNot Nothing)
     End Sub
 
-    Public Shared Function Forms() As Form()
-        Return Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso Not f.IsDisposed).ToArray()
+    ''' <summary>The open forms; the list is read under the lock that Mono takes when it changes it.</summary>
+    Public Shared Function Forms(Optional ByVal visibleOnly As Boolean = True) As Form()
+        Dim all() As Form
+        SyncLock Application.OpenForms
+            all = Application.OpenForms.Cast(Of Form)().ToArray()
+        End SyncLock
+        Return all.Where(Function(f) Not visibleOnly OrElse (f.Visible AndAlso Not f.IsDisposed)).ToArray()
     End Function
 
     Public Function Form(ByVal name As String) As Form
@@ -166,14 +180,34 @@ Public Class Program
         WaitFor(Function() Form(formName) IsNot Nothing)
     End Sub
 
+    ''' <summary>
+    ''' Ends the program's message loop on its thread. ExitThread disposes the thread's forms, but
+    ''' Mono posts its quit to the loop's main form, gone by then, or to the queue of the process's
+    ''' first window thread; so the quit is posted to the anchor's window, on the program's queue.
+    ''' </summary>
+    Private Sub Quit()
+        Application.ExitThread()
+        Dim winforms As Reflection.Assembly = GetType(Form).Assembly
+        Dim wmQuit As Object = [Enum].ToObject(winforms.GetType("System.Windows.Forms.Msg"), &H12)
+        Dim post As Reflection.MethodInfo = winforms.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static, Nothing, {GetType(IntPtr), wmQuit.GetType(), GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        post.Invoke(Nothing, {anchor.Handle, wmQuit, IntPtr.Zero, IntPtr.Zero})
+    End Sub
+
+    ''' <summary>
+    ''' Ends the program's thread before the next test starts one. A modal loop open at that moment
+    ''' takes the quit for itself and the code after it may open forms again, so this is repeated
+    ''' until the thread has ended. No form is touched from this thread.
+    ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            anchor.BeginInvoke(New MethodInvoker(Sub() Application.ExitThread()))
-            thread.Join(10000)
-        Catch
-        End Try
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            Try : f.Invoke(New MethodInvoker(AddressOf f.Dispose)) : Catch : End Try
-        Next
+        Dim until As Date = Date.Now.AddSeconds(30)
+        Do While thread.IsAlive
+            If Date.Now > until Then Throw New TimeoutException("the program did not end; open: " & String.Join(", ", Forms().Select(Function(f) f.Name)))
+            Try
+                anchor.BeginInvoke(New MethodInvoker(AddressOf Quit))
+            Catch ex As Exception When TypeOf ex Is ObjectDisposedException OrElse TypeOf ex Is InvalidOperationException
+                ' The anchor has gone: the thread is ending.
+            End Try
+            thread.Join(1000)
+        Loop
     End Sub
 End Class

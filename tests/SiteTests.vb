@@ -94,8 +94,9 @@ Public Class ServersetTests
             Assert.NotNull(app.Form("frm_serverset"))
             app.Act(Sub() app.Form("frm_serverset").Close())
             app.Box(DialogResult.Yes)
-            Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing)
+            app.Idle()
             Assert.Null(app.Form("frm_serverset"))
+            Assert.NotNull(app.Form("frm_select"))
         End Using
     End Sub
 
