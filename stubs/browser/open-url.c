@@ -1,9 +1,9 @@
 /* Stand-in for the system handing a web address to the browser. Mono 6.8's Process.Start of an
  * address tries it as a program, then finds xdg-open but never starts it, so no address reaches a
- * browser here. Loaded into the program's mono with LD_PRELOAD (run.sh): for a path that holds
- * "://", access() answers allowed and stat() an executable file, so Mono takes the address as the
- * program, and execve() of it runs $BROWSER with the address (from its http/https scheme on).
- * Every other path goes to the real call. */
+ * browser here. Loaded into the program's mono with LD_PRELOAD (run.sh): for a path that holds an
+ * http:// or https:// address, access() answers allowed and stat() an executable file, so Mono
+ * takes the address as the program, and execve() of it runs $BROWSER with the address. Every
+ * other path goes to the real call. */
 #define _GNU_SOURCE
 #include <dlfcn.h>
 #include <stdlib.h>
@@ -11,13 +11,13 @@
 #include <sys/stat.h>
 #include <unistd.h>
 
+/* The web address in a path that Mono built from it (a folder before it), or NULL. */
 static const char *address(const char *path)
 {
     const char *at;
-    if (!path || !strstr(path, "://")) return NULL;
+    if (!path) return NULL;
     at = strstr(path, "http://");
-    if (!at) at = strstr(path, "https://");
-    return at ? at : strstr(path, "://");
+    return at ? at : strstr(path, "https://");
 }
 
 int access(const char *path, int mode)
