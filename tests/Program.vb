@@ -199,15 +199,14 @@ Public Class Program
     ''' until the thread has ended. No form is touched from this thread.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dim until As Date = Date.Now.AddSeconds(30)
-        Do While thread.IsAlive
-            If Date.Now > until Then Throw New TimeoutException("the program did not end; open: " & String.Join(", ", Forms().Select(Function(f) f.Name)))
-            Try
-                anchor.BeginInvoke(New MethodInvoker(AddressOf Quit))
-            Catch ex As Exception When TypeOf ex Is ObjectDisposedException OrElse TypeOf ex Is InvalidOperationException
-                ' The anchor has gone: the thread is ending.
-            End Try
-            thread.Join(1000)
-        Loop
+        WaitFor(Function()
+                    If Not thread.IsAlive Then Return True
+                    Try
+                        anchor.BeginInvoke(New MethodInvoker(AddressOf Quit))
+                    Catch ex As Exception When TypeOf ex Is ObjectDisposedException OrElse TypeOf ex Is InvalidOperationException
+                        ' The anchor has gone: the thread is ending.
+                    End Try
+                    Return thread.Join(1000)
+                End Function)
     End Sub
 End Class
