@@ -73,7 +73,7 @@ ByVal lpFileName As String) As Integer
     Public Sub lb_MoveDown(ByVal sender As Windows.Forms.ComboBox)
         With sender
             Dim i As Integer = .SelectedIndex
-            If i < .Items.Count - 1 Then
+            If i >= 0 And i < .Items.Count - 1 Then
                 Dim value As Object = .SelectedItem
                 .Items.RemoveAt(i)
                 .Items.Insert(i + 1, value)
@@ -165,7 +165,7 @@ ByVal lpFileName As String) As Integer
         Dim NeueGrBreite As Long = 0
         Dim NeueGrHoehe As Long = [size]
         If Grafikbreite < NeueGrHoehe Then NeueGrHoehe = Grafikbreite
-        Dim Faktor As Long = Grafikbreite / NeueGrHoehe 'Verkleinerungsfaktor
+        Dim Faktor As Double = Grafikbreite / NeueGrHoehe 'Verkleinerungsfaktor
         NeueGrBreite = Grafikhoehe / Faktor 'Gesamtmaße erechnen
         Resize = Grafikdatei.GetThumbnailImage(NeueGrHoehe, NeueGrBreite, Nothing, System.IntPtr.Zero)
         Return Resize
@@ -213,6 +213,7 @@ ByVal lpFileName As String) As Integer
         ftpDirRequest.UsePassive = False
         ftpDirRequest.Method = WebRequestMethods.Ftp.MakeDirectory
         Dim ftpResponse As Net.FtpWebResponse = CType(ftpDirRequest.GetResponse(), Net.FtpWebResponse)
+        ftpResponse.Close()
         Return True
     End Function
 
@@ -224,6 +225,7 @@ ByVal lpFileName As String) As Integer
         ftpDirRequest.UsePassive = False
         ftpDirRequest.Method = WebRequestMethods.Ftp.DeleteFile
         Dim ftpResponse As Net.FtpWebResponse = CType(ftpDirRequest.GetResponse(), Net.FtpWebResponse)
+        ftpResponse.Close()
         Return True
     End Function
     Public Function FTP_RemoveDir(host As String, username As String, password As String, remoteFile As String) As String
@@ -234,6 +236,7 @@ ByVal lpFileName As String) As Integer
         ftpDirRequest.UsePassive = False
         ftpDirRequest.Method = WebRequestMethods.Ftp.RemoveDirectory
         Dim ftpResponse As Net.FtpWebResponse = CType(ftpDirRequest.GetResponse(), Net.FtpWebResponse)
+        ftpResponse.Close()
         Return True
     End Function
     Public Function ConvertToUmlaut(ByVal Zeichenfolge As String) As String
@@ -290,10 +293,10 @@ ByVal lpFileName As String) As Integer
         Dim fund As String = read_ini(ini, what)
         newval = newval.Replace("=", "--")
         Debug.Print("Fund: " & fund & "----" & ini & what & "=" & newval & vbNewLine)
-        If fund = "" Then
+        Dim reg As New System.Text.RegularExpressions.Regex("^" & what & "=(.*)" & vbNewLine, RegexOptions.Multiline)
+        If Not reg.IsMatch(If(ini, "")) Then
             ini = ini & what & "=" & newval & vbNewLine
         Else
-            Dim reg As New System.Text.RegularExpressions.Regex(what & "=(.*)" & vbNewLine)
             Dim res As String = reg.Replace(ini, what & "=" & newval.Replace(vbNewLine, "") & vbNewLine, 1)
             Return res
         End If
@@ -319,15 +322,15 @@ ByVal lpFileName As String) As Integer
         End If
     End Function
     Public Function ImageFromWeb(ByVal sURL As String) As Image
-        Dim oImageStream As IO.StreamReader, myImage As Image
+        Dim oImageStream As New IO.MemoryStream(), myImage As Image
         Try
             Dim oWebReq As System.Net.WebRequest = System.Net.WebRequest.Create(sURL)
             oWebReq.Method = "GET"
             Dim oResp As System.Net.WebResponse = oWebReq.GetResponse
             Application.DoEvents()
-            oImageStream = New IO.StreamReader(oResp.GetResponseStream)
-            myImage = Image.FromStream(oImageStream.BaseStream)
-            oImageStream.Close()
+            ' The image reads its stream for as long as it lives, so the stream is a copy in memory that stays open.
+            oResp.GetResponseStream.CopyTo(oImageStream)
+            myImage = Image.FromStream(oImageStream)
             oResp.Close()
             Return myImage
         Catch ex As Exception
@@ -335,10 +338,10 @@ ByVal lpFileName As String) As Integer
         End Try
     End Function
     Public Function LoadImage(ByVal PictureBoxs As PictureBox, ByVal File As String)
-        Dim stream As IO.FileStream
-        stream = New IO.FileStream(File, IO.FileMode.Open, IO.FileAccess.Read)
+        Dim stream As IO.MemoryStream
+        ' Read whole, so the file is neither locked nor left open; the image keeps the open copy.
+        stream = New IO.MemoryStream(IO.File.ReadAllBytes(File))
         PictureBoxs.Image = Image.FromStream(stream)
-        stream.Close()
         Return True
     End Function
     Public Function DeCrypt_psw(ByVal psw As String)
@@ -367,7 +370,7 @@ ByVal lpFileName As String) As Integer
         End If
     End Function
     Public Function IsNumeric(ByVal str As String)
-        Dim Rule As New Regex("\d+")
+        Dim Rule As New Regex("^\d+$")
         Dim Matches As Match = Rule.Match(str)
         Return Matches.Success
     End Function
