@@ -6,14 +6,14 @@ Public Class frm_login
 
         Dim zwtext As String
         Try
-            zwtext = OpenURL("http://" & awk_addr & "/post.php?mode=login&domain=" & UrlEncode(user_domain) & "&user=" & UrlEncode(user_name) & "&psw=" & UrlEncode(user_psw))
+            zwtext = OpenURL("http://" & awk_addr & "/post.php?mode=login&domain=" & user_domain & "&user=" & user_name & "&psw=" & UrlEncode(user_psw))
         Catch ex As Exception
             zwtext = ""
         End Try
 
         If Not zwtext = "" Then
             user_id = read_zinfo(zwtext, "awk_id")
-            If IsNumeric(Convert.ToDecimal(user_id)) Then
+            If IsNumeric(user_id) Then
                 user_name = read_zinfo(zwtext, "awk_user")
                 user_realname = read_zinfo(zwtext, "awk_realname")
                 user_psw = UrlDecode(read_zinfo(zwtext, "awk_psw"))
@@ -148,6 +148,8 @@ Public Class frm_login
                 System.Diagnostics.Process.Start("http://" & awk_addr & "/dl.php?dl=1")
                 End
             End If
+        ElseIf zwtext = "" Then
+            MsgBox("Es konnte keine Verbindung hergestellt werden." & vbNewLine & awk_addr & " ist nicht erreichbar!", MsgBoxStyle.Critical, "Verbindungsfehler!")
         Else
             MsgBox("Sie benutzen gerade die aktuellste Version!", MsgBoxStyle.Information, "Kein Update!")
         End If

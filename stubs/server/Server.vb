@@ -82,9 +82,8 @@ Module Server
                     Case "domains"
                         Send(ctx, String.Join("|", Accounts().Select(Function(a) a("awk_domain")).Distinct()))
                     Case "login"
-                        ' domain and user arrive URL-encoded once more than typed.
-                        Dim domain As String = HttpUtility.UrlDecode(q("domain"), utf8)
-                        Dim user As String = HttpUtility.UrlDecode(q("user"), utf8)
+                        Dim domain As String = q("domain")
+                        Dim user As String = q("user")
                         For Each a In Accounts()
                             If a("awk_domain") = domain And a("awk_user") = user And EnCrypt(a("awk_psw")) = q("psw") Then
                                 Send(ctx, String.Concat(a.Select(Function(kv) kv.Key & "=" & If(kv.Key.EndsWith("psw"), HttpUtility.UrlEncode(EnCrypt(kv.Value), utf8), kv.Value) & ";")))
