@@ -105,8 +105,8 @@ Public Class frm_links
             Dim file_save As String
             file_save = Base64_EnCode(TextBox_Url.Text) & ".dsc"
             ' The upload sends a file, so the description is first written locally under the
-            ' server file name.
-            filename = AppPath & "\data\" & file_save
+            ' server file name, with "/" (which Base64 can hold) as "_" for the local folder.
+            filename = AppPath & "\data\" & file_save.Replace("/", "_")
             My.Computer.FileSystem.WriteAllText(filename, TextBox_Desc.Text, False, System.Text.Encoding.Default)
 
             Try
@@ -116,7 +116,7 @@ Public Class frm_links
                 ' An edited address produced a new file name, so the old file is removed only
                 ' after the new one uploaded.
                 If ready And current_link <> file_save And current_link <> "new" Then
-                    FTP_Delete(user_domain, ftp_user, DeCrypt_psw(ftp_psw), ftp_path & "/quicklinks/" & current_link)
+                    FTP_Delete(ftp_domain, ftp_user, DeCrypt_psw(ftp_psw), ftp_path & "/quicklinks/" & current_link)
                 End If
                 Button1.Enabled = False
 

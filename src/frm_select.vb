@@ -24,7 +24,7 @@ Public Class frm_select
 
                 ' Alle autocontent Funktionen auflisten:
                 For i = 0 To getautocontent.Length - 1
-                    ComboBox1.Items.Add(getautocontent(i)(0).ToString.ToUpper & getautocontent(i).Substring(1)) 'text mit großen Anfangsbuchstaben
+                    If getautocontent(i) <> "" Then ComboBox1.Items.Add(getautocontent(i)(0).ToString.ToUpper & getautocontent(i).Substring(1)) 'text mit großen Anfangsbuchstaben
                 Next
 
                 If getautocontent.Length <> 0 Then : ComboBox1.Text = getautocontent(0) : End If

@@ -3,6 +3,8 @@ Public Class frm_serverset
     Dim ini As String
     Dim geaendert As Boolean = False
     Dim wr As String
+    Dim autocontent_site As String = ""
+    Dim abteilung As String = ""
 
     Private Sub frm_serverset_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If geaendert = True Then
@@ -621,7 +623,7 @@ Public Class frm_serverset
             Button1.Enabled = False
 
             Try
-                FTP_Upload(user_domain, ftp_user, DeCrypt_psw(ftp_psw), path & "\settings.ini", ftp_path & "/settings.ini")
+                FTP_Upload(ftp_domain, ftp_user, DeCrypt_psw(ftp_psw), path & "\settings.ini", ftp_path & "/settings.ini")
                 Kill(path & "\settings.ini")
                 MsgBox("Die Einstellungen wurden gespeichert!", MsgBoxStyle.Information, "Einstellungen übertragen!")
                 geaendert = False
@@ -726,7 +728,10 @@ Public Class frm_serverset
     End Sub
 
     Private Sub page_autocontent_site_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ini_page_autocontent_site.SelectedIndexChanged
-        ini_page_autocontent_siteset.Text = read_ini(wr, "page_autocontent_" & sender.text)
+        ' The edit of the page shown so far is kept in ini, so it is neither lost nor saved stale.
+        If autocontent_site <> "" And ini_page_autocontent_siteset.Text <> read_ini(ini, "page_autocontent_" & autocontent_site) Then ini = write_ini(ini, "page_autocontent_" & autocontent_site, ini_page_autocontent_siteset.Text)
+        autocontent_site = sender.text
+        ini_page_autocontent_siteset.Text = read_ini(ini, "page_autocontent_" & sender.text)
     End Sub
 
     Private Sub ini_page_autocontent_siteset_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ini_page_autocontent_siteset.TextChanged
@@ -744,7 +749,9 @@ Public Class frm_serverset
     End Sub
 
     Private Sub abteilung_auswahl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles abteilung_auswahl.SelectedIndexChanged
-        ini_page_kalender_X.Text = read_ini(wr, "page_kalender_" & sender.text)
+        If abteilung <> "" And ini_page_kalender_X.Text <> read_ini(ini, "page_kalender_" & abteilung) Then ini = write_ini(ini, "page_kalender_" & abteilung, ini_page_kalender_X.Text)
+        abteilung = sender.text
+        ini_page_kalender_X.Text = read_ini(ini, "page_kalender_" & sender.text)
     End Sub
 
     Private Sub page_kalender_X_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ini_page_kalender_X.TextChanged

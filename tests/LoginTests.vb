@@ -3,15 +3,23 @@ Imports Automatik_Webpage_Konfig
 Public Class LoginTests
     <Fact>
     Public Sub RightLoginShowsTheSelectionScreen()
-        Using app As New Program()
-            app.Login("localhost", "max", "geheim")
-            Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing)
-            Assert.Null(app.Form("frm_login"))
-            Assert.Equal("Guten Tag, Max Muster!", app.Text("frm_select", "GroupBox1"))
-            Assert.Matches("^Auf den Server sind bereits [0-9.]+MB von 50MB belegt\.$", app.Text("frm_select", "Label11"))
-            Assert.Equal("AWK Version: 1.0.0.0 <-> Webversion: 1.0.X", app.Text("frm_select", "Label10"))
-            Assert.Equal({"News", "Downloads"}, app.Items("frm_select", "ComboBox1"))
-        End Using
+        Dim ini As String = Path.Combine(Program.Site, "settings.ini")
+        Dim settings As String = File.ReadAllText(ini)
+        ' The site's list of automatic functions ends with its separator.
+        File.WriteAllText(ini, settings.Replace("page_autocontent=news;downloads", "page_autocontent=news;downloads;"))
+        Try
+            Using app As New Program()
+                app.Login("localhost", "max", "geheim")
+                Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing)
+                Assert.Null(app.Form("frm_login"))
+                Assert.Equal("Guten Tag, Max Muster!", app.Text("frm_select", "GroupBox1"))
+                Assert.Matches("^Auf den Server sind bereits [0-9.]+MB von 50MB belegt\.$", app.Text("frm_select", "Label11"))
+                Assert.Equal("AWK Version: 1.0.0.0 <-> Webversion: 1.0.X", app.Text("frm_select", "Label10"))
+                Assert.Equal({"News", "Downloads"}, app.Items("frm_select", "ComboBox1"))
+            End Using
+        Finally
+            File.WriteAllText(ini, settings)
+        End Try
     End Sub
 
     <Fact>

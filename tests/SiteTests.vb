@@ -33,7 +33,47 @@ Public Class LinksTests
             app.Idle()
             Assert.False(File.Exists(LinkFile("http://anders.example")))
             Assert.Equal({"http://www.example.org", "- - - - - - - - - - - - - - - -", "Neuer Quick-Link"}, app.Items("frm_links", "ComboLinks"))
+
+            ' An address whose file name holds a "/".
+            app.Choose("frm_links", "ComboLinks", "Neuer Quick-Link")
+            app.SetText("frm_links", "TextBox_Url", "http://shop.example/?id=1")
+            app.SetText("frm_links", "TextBox_Desc", "Shop")
+            app.Click("frm_links", "Button1")
+            Assert.Equal("Shop", File.ReadAllText(LinkFile("http://shop.example/?id=1")))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub FtpWorkGoesToTheFtpHostWhereItIsNotTheWebHost()
+        ' The site answers on every loopback address, its FTP server on 127.0.0.1 (localhost) alone.
+        Dim accounts As String = Path.Combine(Program.Work, "portal", "accounts.txt")
+        Dim before As String = File.ReadAllText(accounts)
+        Dim settings As String = File.ReadAllText(Path.Combine(Program.Site, "settings.ini"))
+        File.AppendAllText(accounts, "awk_id=3;awk_user=anna;awk_realname=Anna;awk_psw=anna1;awk_domain=127.0.0.2;awk_gbpsw=gast123;awk_domainpath=/awk;ftp_domain=localhost;ftp_user=awkftp;ftp_psw=ftp123;ftp_path=/awk;awk_images=1;awk_links=1;awk_news=1;awk_content=1;awk_guestbook=1;awk_contact=1;awk_pagesettings=1;awk_newsbbc=1;awk_kalender=1;" & vbLf)
+        Try
+            Using app As New Program()
+                app.Login("127.0.0.2", "anna", "anna1")
+                Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing)
+                app.Click("frm_select", "Button4")
+                Program.WaitFor(Function() app.Form("frm_links") IsNot Nothing)
+                app.Choose("frm_links", "ComboLinks", "http://www.example.org")
+                app.SetText("frm_links", "TextBox_Url", "http://www.example.org/neu")
+                app.Click("frm_links", "Button1")
+                Assert.False(File.Exists(LinkFile("http://www.example.org")))
+                Assert.Equal("Beispielseite", File.ReadAllText(LinkFile("http://www.example.org/neu")))
+                app.Act(Sub() app.Form("frm_links").Close())
+                app.Click("frm_select", "Button7")
+                Program.WaitFor(Function() app.Form("frm_serverset") IsNot Nothing)
+                app.SetText("frm_serverset", "ini_page_name", "Anna")
+                app.Click("frm_serverset", "Button1")
+                Assert.StartsWith("Einstellungen übertragen!", app.Box())
+            End Using
+        Finally
+            File.WriteAllText(accounts, before)
+            File.WriteAllText(Path.Combine(Program.Site, "settings.ini"), settings)
+            File.Delete(LinkFile("http://www.example.org/neu"))
+            File.WriteAllText(LinkFile("http://www.example.org"), "Beispielseite")
+        End Try
     End Sub
 
     <Fact>
@@ -68,9 +108,21 @@ Public Class ServersetTests
                 app.SetText("frm_serverset", "ini_page_title", "Neuer Titel")
                 app.SetText("frm_serverset", "ini_page_gb_psw", "geheim2")
                 Assert.Equal(Color.Blue, app.Read(Function() CType(app.Ctl("frm_serverset", "ini_page_title"), Control).ForeColor))
+                ' An edit for one page or department outlives choosing another one.
+                app.Choose("frm_serverset", "ini_page_autocontent_site", "news")
+                app.SetText("frm_serverset", "ini_page_autocontent_siteset", "7")
+                app.Choose("frm_serverset", "ini_page_autocontent_site", "downloads")
+                Assert.Equal("10", app.Text("frm_serverset", "ini_page_autocontent_siteset"))
+                app.Choose("frm_serverset", "ini_page_autocontent_site", "news")
+                Assert.Equal("7", app.Text("frm_serverset", "ini_page_autocontent_siteset"))
+                app.Choose("frm_serverset", "abteilung_auswahl", "1")
+                app.SetText("frm_serverset", "ini_page_kalender_X", "Jugend")
+                app.Choose("frm_serverset", "abteilung_auswahl", "2")
+                app.Choose("frm_serverset", "abteilung_auswahl", "1")
+                Assert.Equal("Jugend", app.Text("frm_serverset", "ini_page_kalender_X"))
                 app.Click("frm_serverset", "Button1")
                 Assert.StartsWith("Einstellungen übertragen!", app.Box())
-                Assert.Equal(before.Replace("page_title=Musterseite", "page_title=Neuer Titel").Replace("page_gb_psw=gast123", "page_gb_psw=geheim2"), File.ReadAllText(Ini))
+                Assert.Equal(before.Replace("page_title=Musterseite", "page_title=Neuer Titel").Replace("page_gb_psw=gast123", "page_gb_psw=geheim2").Replace("page_autocontent_news=5", "page_autocontent_news=7") & "page_kalender_1=Jugend" & vbCrLf, File.ReadAllText(Ini))
                 Assert.Contains("awk_id=1;awk_user=max;awk_realname=Max Muster;awk_psw=geheim;awk_domain=localhost;awk_gbpsw=geheim2;", File.ReadAllText(Path.Combine(Program.Work, "portal", "accounts.txt")))
                 app.Act(Sub() app.Form("frm_serverset").Close())
                 Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing)
