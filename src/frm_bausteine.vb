@@ -116,10 +116,10 @@ Public Class frm_bausteine
             Try
                 WebBrowser1.Document.ExecCommand("SelectAll", False, DBNull.Value)
                 WebBrowser1.Document.ExecCommand("Copy", False, DBNull.Value)
+                MsgBox("Ihr Dokument ist in Zwischenablage!" & vbNewLine & "Sie brauchen es nur noch in NVU einfügen.", MsgBoxStyle.Information, "Dokument kopiert")
+                Me.Close()
             Catch
             End Try
-            MsgBox("Ihr Dokument ist in Zwischenablage!" & vbNewLine & "Sie brauchen es nur noch in NVU einfügen.", MsgBoxStyle.Information, "Dokument kopiert")
-            Me.Close()
         End If
     End Sub
 

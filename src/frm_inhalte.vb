@@ -40,6 +40,7 @@ Public Class frm_inhalte
             MsgBox("Fehler beim Verbinden!" & vbNewLine & "Probieren Sie diesen Vorgang nochmal." & vbNewLine & vbNewLine & "Sollte es nicht gehen: Beim Administrator melden!", 48, "Login fehlgeschlagen!")
             frm_select.Show()
             Me.Close()
+            Exit Sub
         End If
 
         Try
@@ -60,6 +61,7 @@ Public Class frm_inhalte
             MsgBox("Fehler beim Verbinden!" & vbNewLine & "Probieren Sie diesen Vorgang nochmal." & vbNewLine & vbNewLine & "Sollte es nicht gehen: Beim Administrator melden!", 48, "Login fehlgeschlagen!")
             frm_select.Show()
             Me.Close()
+            Exit Sub
         End If
 
         Try
@@ -194,8 +196,6 @@ Public Class frm_inhalte
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        ' Watching of the local copy stops before the server page is removed.
-        Timer_checkfile.Enabled = False
         Dim msgB_res As Integer
         Dim file_name As String
         file_name = ComboBox1.Text
@@ -203,6 +203,8 @@ Public Class frm_inhalte
         If file_name <> "" Then
             msgB_res = MsgBox("Möchten Sie die Seite wirklich löschen?" & vbNewLine & "Wichtige Dokumente könnten verloren gehen! (Backups werden als *.bak gespeichert)", 36, "Seite löschen")
             If msgB_res = 6 Then
+                ' Watching of the local copy of this page stops before the server page is removed.
+                If Timer_checkfile.Tag = AppPath & "\data\sites\" & user_domain & "\" & file_name Then Timer_checkfile.Enabled = False
                 Try
                     Dim worked As Boolean
                     ' The page is deleted first and its title file second. A failure on the title
@@ -339,7 +341,7 @@ Public Class frm_inhalte
             ' One character past the key is kept, the comma that follows the key.
             str1 = Mid$(FF_Pfref_str, 1, pos1 + suche_len)
             Dim pos2 As Integer
-            Dim str2 As String = Mid$(FF_Pfref_str, pos1 + suche_len, pos1)
+            Dim str2 As String = Mid$(FF_Pfref_str, pos1 + suche_len, Len(FF_Pfref_str))
             pos2 = InStr(1, str2, ");")
             Dim str3 As String
             ' pos2 is relative to str2, which starts at pos1 + suche_len. Adding that offset and
@@ -400,7 +402,9 @@ Public Class frm_inhalte
                     new_size = 0
                 End If
                 If new_size <> 0 Then
-                    image_fromFile = CreateNewSize(image_fromFile, new_size)
+                    Using original As System.Drawing.Image = image_fromFile
+                        image_fromFile = CreateNewSize(original, new_size)
+                    End Using
                 End If
 
                 ' JPG speichern
@@ -414,6 +418,8 @@ Public Class frm_inhalte
                 Using PicStream As New IO.FileStream(PicFile, IO.FileMode.Create)
                     image_fromFile.Save(PicStream, JpgEncoder(1), myEncoderParameters)
                 End Using
+                image_fromFile.Dispose()
+                LoadImage.Dispose()
 
                 ' Neues Bild hochladen
                 Try
@@ -440,6 +446,7 @@ Public Class frm_inhalte
             Button1.Enabled = True
         Catch
             ' Any failure above, including an unreadable image file, ends here.
+            Me.Enabled = True
             MessageBox.Show("Das ausgewählte Bild enthält ein Fehler!")
         End Try
     End Sub
@@ -893,6 +900,10 @@ Public Class frm_inhalte
                         MsgBox("Der Server hat ein Fehler zurückgegeben.. Versuchen Sie es noch einmal!", 48, "Serverfehler")
                     End Try
                 End If
+            Else
+                ' This save is not uploaded; watching goes on for later ones.
+                last_filetime = CInt(file_check_timestamp)
+                Timer_checkfile.Enabled = True
             End If
         End If
     End Sub

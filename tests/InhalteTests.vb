@@ -103,6 +103,17 @@ Public Class InhalteTests
                 Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, uploaded.RawFormat.Guid)
             End Using
 
+            ' A thin strip has no height left at 300 pixels: the error is shown and the form stays usable.
+            Dim strip As String = Path.Combine(Path.GetTempPath(), "Linie.jpg")
+            Using bmp As New Bitmap(1200, 2)
+                bmp.Save(strip, Imaging.ImageFormat.Jpeg)
+            End Using
+            app.Click("frm_inhalte", "Button1")
+            app.PickFiles(strip)
+            Assert.EndsWith(": Das ausgewählte Bild enthält ein Fehler!", app.Box())
+            app.Idle()
+            Assert.True(app.Read(Function() app.Form("frm_inhalte").Enabled))
+
             app.Choose("frm_inhalte", "ComboBox4", "- Dokument: PDF-Datei")
             app.Click("frm_inhalte", "Button1")
             app.PickFiles(doc)
@@ -228,6 +239,15 @@ Public Class InhalteTests
         Assert.Equal("", read_ini(ini, "c"))
         Assert.Equal("a=2" & vbNewLine & "b=x--y" & vbNewLine, write_ini(ini, "a", "2"))
         Assert.Equal(ini & "c=p--q" & vbNewLine, write_ini(ini, "c", "p=q"))
+        Assert.Equal("ba=1" & vbNewLine & "a=3" & vbNewLine, write_ini("ba=1" & vbNewLine & "a=" & vbNewLine, "a", "3"))
+        Using thumb As Image = CreateThumb(New Bitmap(1000, 500), 300)
+            Assert.Equal(New Size(300, 150), thumb.Size)
+        End Using
+        Using box As New ComboBox()
+            box.Items.AddRange({"x", "y"})
+            lb_MoveDown(box)
+            Assert.Equal({"x", "y"}, box.Items.Cast(Of String)())
+        End Using
         Assert.Equal("pdf", explode_end(".", "a.b.pdf"))
         Assert.Equal("a.b", explode_vorend(".", "a.b.pdf"))
         Assert.Equal("Gruesse__u__Kuesse_", ReplaceForWeb("Grüße & Küsse!?"))
