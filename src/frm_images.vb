@@ -89,7 +89,7 @@ Public Class frm_images
                 Try
                     If Not POST_Upload(dateiname, postupload_url, "gallery/" & ListAlben.Text & "/" & hochend_name, False) Then MsgBox(last_error)
                 Catch ex As Exception
-                    MsgBox("Der Server hat ein Fehler zurückgegeben.. Bitte versuche es noch einmal!", 48, "Serverfehler")
+                    MsgBox("Der Server hat ein Fehler zurückgegeben.. Bitte versuche es noch einmal!", MsgBoxStyle.Exclamation, "Serverfehler")
                 End Try
             Next
             LoadImages()

@@ -37,7 +37,7 @@ Public Class frm_inhalte
             ComboBox1.Items.Add("- - - - - - - - -")
             ComboBox1.Items.Add("Neue HTML")
         Else
-            MsgBox("Fehler beim Verbinden!" & vbNewLine & "Probieren Sie diesen Vorgang nochmal." & vbNewLine & vbNewLine & "Sollte es nicht gehen: Beim Administrator melden!", 48, "Login fehlgeschlagen!")
+            MsgBox("Fehler beim Verbinden!" & vbNewLine & "Probieren Sie diesen Vorgang nochmal." & vbNewLine & vbNewLine & "Sollte es nicht gehen: Beim Administrator melden!", MsgBoxStyle.Exclamation, "Login fehlgeschlagen!")
             frm_select.Show()
             Me.Close()
             Exit Sub
@@ -58,7 +58,7 @@ Public Class frm_inhalte
                 End If
             Next
         Else
-            MsgBox("Fehler beim Verbinden!" & vbNewLine & "Probieren Sie diesen Vorgang nochmal." & vbNewLine & vbNewLine & "Sollte es nicht gehen: Beim Administrator melden!", 48, "Login fehlgeschlagen!")
+            MsgBox("Fehler beim Verbinden!" & vbNewLine & "Probieren Sie diesen Vorgang nochmal." & vbNewLine & vbNewLine & "Sollte es nicht gehen: Beim Administrator melden!", MsgBoxStyle.Exclamation, "Login fehlgeschlagen!")
             frm_select.Show()
             Me.Close()
             Exit Sub
@@ -92,7 +92,7 @@ Public Class frm_inhalte
             ComboMenu_1.Items.Add("- - - - - - - - -")
             ComboMenu_1.Items.Add("Neuer Menüpunkt")
         Else
-            MsgBox("Fehler bseim Verbinden!" & vbNewLine & "Probieren Sie diesen Vorgang nochmal." & vbNewLine & vbNewLine & "Sollte es nicht gehen: Beim Administrator melden!", 48, "Login fehlgeschlagen!")
+            MsgBox("Fehler bseim Verbinden!" & vbNewLine & "Probieren Sie diesen Vorgang nochmal." & vbNewLine & vbNewLine & "Sollte es nicht gehen: Beim Administrator melden!", MsgBoxStyle.Exclamation, "Login fehlgeschlagen!")
             frm_select.Show()
             Me.Close()
         End If
@@ -157,7 +157,7 @@ Public Class frm_inhalte
                         frm_inhalte_Load(sender, e)
                         ComboBox1.Text = dateiname_include & ".html"
                     Catch
-                        MsgBox("Der Server hat ein Fehler zurückgegeben.. Versuchen Sie es noch einmal!", 48, "Serverfehler")
+                        MsgBox("Der Server hat ein Fehler zurückgegeben.. Versuchen Sie es noch einmal!", MsgBoxStyle.Exclamation, "Serverfehler")
                     End Try
                 End If
             Next
@@ -171,7 +171,7 @@ Public Class frm_inhalte
             ' The page name becomes part of a local path, so it must resolve inside the data
             ' folder.
             If Not PathInFolder(AppPath & "\data", file_name & ".txt") Then
-                MsgBox("Ungültiger Dateiname!", 16, "Fehler!")
+                MsgBox("Ungültiger Dateiname!", MsgBoxStyle.Critical, "Fehler!")
                 Exit Sub
             End If
             Dim file_path As String = AppPath & "\data\" & file_name & ".txt"
@@ -190,7 +190,7 @@ Public Class frm_inhalte
                     MsgBox("Der Titel wurde geändert!", MsgBoxStyle.Information, "Geändert!")
                 End If
             Catch ex As Exception
-                MsgBox("Ein Fehler ist beim Verbinden aufgetreten.. Versuchen Sie es noch einmal.", 16, "FEHLER!")
+                MsgBox("Ein Fehler ist beim Verbinden aufgetreten.. Versuchen Sie es noch einmal.", MsgBoxStyle.Critical, "FEHLER!")
             End Try
         End If
     End Sub
@@ -201,19 +201,18 @@ Public Class frm_inhalte
         file_name = ComboBox1.Text
         file_name = CType(ReplaceBreaks(file_name), String)
         If file_name <> "" Then
-            msgB_res = MsgBox("Möchten Sie die Seite wirklich löschen?" & vbNewLine & "Wichtige Dokumente könnten verloren gehen! (Backups werden als *.bak gespeichert)", 36, "Seite löschen")
-            If msgB_res = 6 Then
+            msgB_res = MsgBox("Möchten Sie die Seite wirklich löschen?" & vbNewLine & "Wichtige Dokumente könnten verloren gehen! (Backups werden als *.bak gespeichert)", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Seite löschen")
+            If msgB_res = MsgBoxResult.Yes Then
                 ' Watching of the local copy of this page stops before the server page is removed.
                 If Timer_checkfile.Tag = AppPath & "\data\sites\" & user_domain & "\" & file_name Then Timer_checkfile.Enabled = False
                 Try
                     Dim worked As Boolean
                     ' The page is deleted first and its title file second. A failure on the title
-                    ' file is ignored. MsgBox style 36 is 32 (question) + 4 (Yes/No), and the
-                    ' result 6 is Yes.
+                    ' file is ignored.
                     worked = CType(FTP_Delete(ftp_domain, ftp_user, CType(DeCrypt_psw(ftp_psw), String), ftp_path & "/content/" & file_name), Boolean)
                     If worked = True Then ComboBox1.Items.RemoveAt(ComboBox1.SelectedIndex)
                 Catch ex As Exception
-                    MsgBox("Ein Fehler ist beim Verbinden aufgetreten.. Versuchen Sie es noch einmal.", 16, "FEHLER!")
+                    MsgBox("Ein Fehler ist beim Verbinden aufgetreten.. Versuchen Sie es noch einmal.", MsgBoxStyle.Critical, "FEHLER!")
                 End Try
                 Try
                     FTP_Delete(ftp_domain, ftp_user, CType(DeCrypt_psw(ftp_psw), String), ftp_path & "/content/" & file_name & ".txt")
@@ -235,7 +234,7 @@ Public Class frm_inhalte
             mkdir_r(filepath)
             ' ComboBox1.Text becomes part of a local path, so it must stay inside the site folder.
             If Not PathInFolder(filepath, ComboBox1.Text) Then
-                MsgBox("Ungültiger Dateiname!", 16, "Fehler!")
+                MsgBox("Ungültiger Dateiname!", MsgBoxStyle.Critical, "Fehler!")
                 Exit Sub
             End If
 
@@ -271,9 +270,9 @@ Public Class frm_inhalte
 
             Dim open_content As Boolean = True
             ' Yes keeps the local copy with its unsaved edits. No overwrites it with the server
-            ' content fetched above. Style 52 is 48 (exclamation) + 4 (Yes/No).
+            ' content fetched above.
             If System.IO.File.Exists(filepath & "\" & ComboBox1.Text) Then
-                If MsgBox("Es existiert bereits eine HTML in Bearbeitung..!" & vbNewLine & vbNewLine & "Klicken Sie auf ,,Ja´´ um diese weiterhin zu bearbeiten." & vbNewLine & "Klicken Sie auf ,,Nein´´ um die aktuelle Datei aus der Webseite zu laden.", 52, "HTML bearbeiten") = vbYes Then
+                If MsgBox("Es existiert bereits eine HTML in Bearbeitung..!" & vbNewLine & vbNewLine & "Klicken Sie auf ,,Ja´´ um diese weiterhin zu bearbeiten." & vbNewLine & "Klicken Sie auf ,,Nein´´ um die aktuelle Datei aus der Webseite zu laden.", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "HTML bearbeiten") = vbYes Then
                     open_content = False
                 End If
             End If
@@ -301,7 +300,7 @@ Public Class frm_inhalte
                 If Button7.Text <> "HTML erstellen" Then
                     Process.Start(filepath & "\" & ComboBox1.Text)
                 Else
-                    MsgBox("Es wurde kein HTML-Editor gefunden!", 16, "Fehler!")
+                    MsgBox("Es wurde kein HTML-Editor gefunden!", MsgBoxStyle.Critical, "Fehler!")
                 End If
             End If
         End If
@@ -436,7 +435,7 @@ Public Class frm_inhalte
                     Me.Refresh()
                     ListImg.Text = filename_neu
                 Catch
-                    MsgBox("Der Server hat ein Fehler zurückgegeben.. Bitte versuche es noch einmal!", 48, "Serverfehler")
+                    MsgBox("Der Server hat ein Fehler zurückgegeben.. Bitte versuche es noch einmal!", MsgBoxStyle.Exclamation, "Serverfehler")
                 End Try
 
                 Me.Enabled = True
@@ -515,7 +514,7 @@ Public Class frm_inhalte
                         Me.Refresh()
                         ListImg.Text = hochend_name
                     Catch
-                        MsgBox("Der Server hat ein Fehler zurückgegeben.. Bitte versuche es noch einmal!", 48, "Serverfehler")
+                        MsgBox("Der Server hat ein Fehler zurückgegeben.. Bitte versuche es noch einmal!", MsgBoxStyle.Exclamation, "Serverfehler")
                     End Try
 
                     Me.Enabled = True
@@ -524,7 +523,7 @@ Public Class frm_inhalte
 
 
         Else
-            MsgBox("Bitte eine Dokumentenart auswählen", 48)
+            MsgBox("Bitte eine Dokumentenart auswählen", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -553,15 +552,15 @@ Public Class frm_inhalte
         file_name = ListImg.Text
         file_name = CType(ReplaceBreaks(file_name), String)
         If file_name <> "" Then
-            msgB_res = MsgBox("Möchten Sie die Datei wirklich löschen?", 36, "Bild löschen")
-            If msgB_res = 6 Then
+            msgB_res = MsgBox("Möchten Sie die Datei wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Bild löschen")
+            If msgB_res = MsgBoxResult.Yes Then
                 Try
                     Dim worked As Boolean
                     ' The list item is removed only when the FTP delete reports success.
                     worked = CType(FTP_Delete(ftp_domain, ftp_user, CType(DeCrypt_psw(ftp_psw), String), ftp_path & "/content/b/" & file_name), Boolean)
                     If worked = True Then ListImg.Items.RemoveAt(ListImg.SelectedIndex)
                 Catch ex As Exception
-                    MsgBox("Ein Fehler ist beim Verbinden aufgetreten.. Versuchen Sie es noch einmal.", 16, "FEHLER!")
+                    MsgBox("Ein Fehler ist beim Verbinden aufgetreten.. Versuchen Sie es noch einmal.", MsgBoxStyle.Critical, "FEHLER!")
                 End Try
             End If
         End If
@@ -634,7 +633,7 @@ Public Class frm_inhalte
                 ComboMenu_2.Items.Add("- - - - - - - - -")
                 ComboMenu_2.Items.Add("Neuer Menüpunkt")
             Else
-                MsgBox("Fehler beim Verbinden!" & vbNewLine & "Probieren Sie diesen Vorgang nochmal." & vbNewLine & vbNewLine & "Sollte es nicht gehen: Beim Administrator melden!", 48, "Login fehlgeschlagen!")
+                MsgBox("Fehler beim Verbinden!" & vbNewLine & "Probieren Sie diesen Vorgang nochmal." & vbNewLine & vbNewLine & "Sollte es nicht gehen: Beim Administrator melden!", MsgBoxStyle.Exclamation, "Login fehlgeschlagen!")
                 frm_select.Show()
                 Me.Close()
             End If
@@ -683,7 +682,7 @@ Public Class frm_inhalte
                 Kill(file_path)
             End If
         Catch
-            MsgBox("Der Server hat ein Fehler zurückgegeben.. Versuchen Sie es noch einmal!", 48, "Serverfehler")
+            MsgBox("Der Server hat ein Fehler zurückgegeben.. Versuchen Sie es noch einmal!", MsgBoxStyle.Exclamation, "Serverfehler")
         End Try
     End Sub
 
@@ -731,7 +730,7 @@ Public Class frm_inhalte
         If ComboMenu_1.Text <> "" Then
             ' The main entry's URL becomes a file name, so it must resolve inside the data folder.
             If Not PathInFolder(AppPath & "\data", CType(ComboMenu_1a.Items(ComboMenu_1.SelectedIndex) & ".dst", String)) Then
-                MsgBox("Ungültiger Dateiname!", 16, "Fehler!")
+                MsgBox("Ungültiger Dateiname!", MsgBoxStyle.Critical, "Fehler!")
                 Exit Sub
             End If
             ' The submenu file is named after the main entry's URL, both locally and under "menu/"
@@ -763,7 +762,7 @@ Public Class frm_inhalte
                     Kill(file_path)
                 End If
             Catch
-                MsgBox("Der Server hat ein Fehler zurückgegeben.. Versuchen Sie es noch einmal!", 48, "Serverfehler")
+                MsgBox("Der Server hat ein Fehler zurückgegeben.. Versuchen Sie es noch einmal!", MsgBoxStyle.Exclamation, "Serverfehler")
             End Try
         End If
     End Sub
@@ -820,8 +819,8 @@ Public Class frm_inhalte
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Dim msgB_res As Integer
-        msgB_res = MsgBox("Möchten Sie diesen Menüpunkt wirklich löschen?", 36, "Menüpunkt löschen")
-        If ComboMenu_1.SelectedIndex < ComboMenu_1a.Items.Count And ComboMenu_1.Text <> "" And msgB_res = 6 Then
+        msgB_res = MsgBox("Möchten Sie diesen Menüpunkt wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Menüpunkt löschen")
+        If ComboMenu_1.SelectedIndex < ComboMenu_1a.Items.Count And ComboMenu_1.Text <> "" And msgB_res = MsgBoxResult.Yes Then
             Dim index As Integer = ComboMenu_1.SelectedIndex
             ' Both lists drop the same index, and the whole menu file is then rewritten and
             ' uploaded by Button5_Click. A deletion exists on the server only through that
@@ -834,8 +833,8 @@ Public Class frm_inhalte
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         Dim msgB_res As Integer
-        msgB_res = MsgBox("Möchten Sie diesen Menüpunkt wirklich löschen?", 36, "Menüpunkt löschen")
-        If ComboMenu_2.SelectedIndex < ComboMenu_2a.Items.Count And ComboMenu_2.Text <> "" And msgB_res = 6 Then
+        msgB_res = MsgBox("Möchten Sie diesen Menüpunkt wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Menüpunkt löschen")
+        If ComboMenu_2.SelectedIndex < ComboMenu_2a.Items.Count And ComboMenu_2.Text <> "" And msgB_res = MsgBoxResult.Yes Then
             Dim index As Integer = ComboMenu_2.SelectedIndex
             ' The deletion reaches the server only by rewriting the submenu file in Button9_Click.
             ComboMenu_2.Items.RemoveAt(index)
@@ -865,7 +864,7 @@ Public Class frm_inhalte
             If CheckBox1.Checked Then
                 msgB_res = MsgBoxResult.Yes
             Else
-                msgB_res = MsgBox("HTML Datei " & Timer_checkfile.Tag & " wurde geändert.. Möchten Sie die Datei hochladen?", 36, "Datei Hochladen")
+                msgB_res = MsgBox("HTML Datei " & Timer_checkfile.Tag & " wurde geändert.. Möchten Sie die Datei hochladen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Datei Hochladen")
             End If
             If msgB_res = MsgBoxResult.Yes Then
                 Dim file_text As String = Convert.ToString(Timer_checkfile.Tag)
@@ -897,7 +896,7 @@ Public Class frm_inhalte
                         ' timer stays off.
                         Timer_checkfile.Enabled = True
                     Catch
-                        MsgBox("Der Server hat ein Fehler zurückgegeben.. Versuchen Sie es noch einmal!", 48, "Serverfehler")
+                        MsgBox("Der Server hat ein Fehler zurückgegeben.. Versuchen Sie es noch einmal!", MsgBoxStyle.Exclamation, "Serverfehler")
                     End Try
                 End If
             Else
@@ -909,7 +908,7 @@ Public Class frm_inhalte
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
-        If MsgBox("Sind Sie sicher, dass Sie die lokalen Dateien löschen wollen?" & vbNewLine & "Nur lokale Dateien sind betroffen - an der Webseite wird nichts geändert.", 36, "HTML Dateien") = MsgBoxResult.Yes Then
+        If MsgBox("Sind Sie sicher, dass Sie die lokalen Dateien löschen wollen?" & vbNewLine & "Nur lokale Dateien sind betroffen - an der Webseite wird nichts geändert.", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "HTML Dateien") = MsgBoxResult.Yes Then
             Dim folderPath As String = AppPath & "\data\sites\" & user_domain
             If System.IO.Directory.Exists(folderPath) Then
                 ' Only *.html files are matched, so the .bak copies made after uploads remain. A
@@ -995,11 +994,11 @@ Public Class frm_inhalte
                         Me.Refresh()
                     Catch
                         Me.Enabled = True
-                        MsgBox("Der Server hat ein Fehler zurückgegeben..! Bitte versuche es noch einmal!", 48, "Serverfehler")
+                        MsgBox("Der Server hat ein Fehler zurückgegeben..! Bitte versuche es noch einmal!", MsgBoxStyle.Exclamation, "Serverfehler")
 
                     End Try
                 Else
-                    MsgBox("Bitte wähle eine Datei zum Ersetzen aus, die bereits hocheladen wurde!", 48, "Datei auswählen")
+                    MsgBox("Bitte wähle eine Datei zum Ersetzen aus, die bereits hocheladen wurde!", MsgBoxStyle.Exclamation, "Datei auswählen")
                 End If
             Next
         End If

@@ -52,15 +52,14 @@ Public Class frm_links
 
     Private Sub ComboLinks_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboLinks.SelectedIndexChanged
         Dim answer As Integer
-        ' Button1 doubles as the unsaved-changes flag; 6 is the Yes result, so an unchanged form
-        ' loads without asking.
+        ' Button1 doubles as the unsaved-changes flag, so an unchanged form loads without asking.
         If Button1.Enabled = True Then
             answer = MsgBox("Es wurde etwas verändert..." & vbNewLine & "Neue Nachricht laden ohne es zu speichern?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Nachricht verlassen")
         Else
-            answer = 6
+            answer = MsgBoxResult.Yes
         End If
 
-        If answer = 6 Then
+        If answer = MsgBoxResult.Yes Then
             If ComboLinks.Text = "Neuer Quick-Link" Then
                 current_link = "new"
                 Button2.Enabled = False
@@ -140,7 +139,7 @@ Public Class frm_links
                 'nichts tun
             Case Else
                 answer = MsgBox("Möchten Sie die Datei wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Nachricht löschen")
-                If answer = 6 Then
+                If answer = MsgBoxResult.Yes Then
                     Try
                         Dim loesch As Boolean
                         loesch = FTP_Delete(ftp_domain, ftp_user, DeCrypt_psw(ftp_psw), ftp_path & "/quicklinks/" & current_link)

@@ -50,11 +50,11 @@ Public Class frm_login
                 If Mid(zwtext, 1, 1) = "!" Then
                     Dim vbres As Integer
                     vbres = MsgBox("Die Programmversion ist nicht gleich der Webversion." & vbNewLine & "Bitte fordern sie sich die neue Version vom Administrator an!" & vbNewLine & vbNewLine & "Wollen Sie trotzdem fortfahren?" & vbNewLine & "(Es könnten Programmfehler auftreten!)", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Versionen ungleich!")
-                    If vbres = 7 Then Exit Sub
+                    If vbres = MsgBoxResult.No Then Exit Sub
                 ElseIf zwtext = "" Then
                     Dim vbres As Integer
                     vbres = MsgBox("Die Programmversion konnte nicht ausgelesen werden!" & vbNewLine & "Die Webversion scheint veraltet zu sein." & vbNewLine & vbNewLine & "Wollen Sie trotzdem fortfahren?" & vbNewLine & "(Es könnten Programmfehler auftreten!)", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Version nicht gefunden!")
-                    If vbres = 7 Then Exit Sub
+                    If vbres = MsgBoxResult.No Then Exit Sub
                 End If
 
                 awk_webversion = zwtext.Replace("!", "")
@@ -144,7 +144,7 @@ Public Class frm_login
         If zwtext = "1" Then
             Dim vbres As Integer
             vbres = MsgBox("Es ist eine neue Version verfügbar!" & vbNewLine & "Wollen Sie die neue Version herunterladen?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, "Neue Version")
-            If vbres = 6 Then
+            If vbres = MsgBoxResult.Yes Then
                 System.Diagnostics.Process.Start("http://" & awk_addr & "/dl.php?dl=1")
                 End
             End If
