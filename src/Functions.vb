@@ -307,7 +307,6 @@ ByVal lpFileName As String) As Integer
             Dim reg As New System.Text.RegularExpressions.Regex(what & "=(.+?);")
             Dim match As Text.RegularExpressions.Match = reg.Match(txt)
             Dim Gruppe As System.Text.RegularExpressions.GroupCollection = match.Groups
-            Dim ganzer_string As System.Text.RegularExpressions.Group = Gruppe(0)
             Dim inhalt_einer_gruppe As System.Text.RegularExpressions.Group = Gruppe(1)
             Return inhalt_einer_gruppe.Value
         Else
@@ -570,8 +569,7 @@ ByVal lpFileName As String) As Integer
         Return IO.Directory.Exists(DirPath)
     End Function
     Public Function TXT_read(ByVal path As String)
-        Dim Threstring As String = System.IO.File.ReadAllText(path, System.Text.Encoding.Default)
-        Return Threstring
+        Return System.IO.File.ReadAllText(path, System.Text.Encoding.Default)
     End Function
     Public Function TXT_write(ByVal path As String, ByVal TheString As String)
         Try

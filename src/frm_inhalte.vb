@@ -14,14 +14,13 @@ Public Class frm_inhalte
     Private Sub frm_inhalte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = frm_login.Icon
         Dim content As String
-        Dim dummy As String
 
         Try
             content = OpenURL("http://" & user_domain & user_domainpath & "/awk.php?mode=content")
         Catch ex As Exception
             content = ""
         End Try
-        Label11.Text = CType(ReadServerSize(False), String)
+        Label11.Text = ReadServerSize(False)
         If content <> "" Then
             Dim get_lines() As String = content.Split(vbCr)
             ComboBox1.Items.Clear()
@@ -29,8 +28,7 @@ Public Class frm_inhalte
                 ' Lines of three characters or fewer are skipped, which also drops the empty piece
                 ' after the last CR.
                 If Len(get_lines(l)) > 3 Then
-                    dummy = CType(ReplaceBreaks(get_lines(l)), String)
-                    ComboBox1.Items.Add(UrlDecode(dummy))
+                    ComboBox1.Items.Add(UrlDecode(ReplaceBreaks(get_lines(l))))
                 End If
             Next l
             ' These two items always come last. The code relies on them not being server pages.
@@ -53,8 +51,7 @@ Public Class frm_inhalte
             ListImg.Items.Clear()
             For l As Long = 0 To get_lines.Length - 1
                 If Len(get_lines(l)) > 3 Then
-                    dummy = CType(ReplaceBreaks(get_lines(l)), String)
-                    ListImg.Items.Add(UrlDecode(dummy))
+                    ListImg.Items.Add(UrlDecode(ReplaceBreaks(get_lines(l))))
                 End If
             Next
         Else
@@ -79,7 +76,7 @@ Public Class frm_inhalte
                 If Len(get_lines(l)) > 3 Then
                     Dim linecontent As String
                     Dim linecontent_ar As Array
-                    linecontent = CType(ReplaceBreaks(get_lines(l)), String)
+                    linecontent = ReplaceBreaks(get_lines(l))
                     ' A menu line is "text|url". Lines without "|" are skipped in both lists, so
                     ' text and URL stay aligned by index.
                     If InStr(linecontent, "|") > 0 Then
@@ -124,22 +121,20 @@ Public Class frm_inhalte
         Dim dialog As New OpenFileDialog()
         dialog.Filter = "HTML Dateien (*.html)|*.html"
         dialog.Title = "Wähle deine Seite aus"
-        Dim dateiname As String
         Dim mypath As String = AppPath & "\data\sites\" & user_domain
         mkdir_r(mypath)
         dialog.InitialDirectory = mypath
         dialog.FileName = ComboBox1.Text
         dialog.Multiselect = False
         If dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            For Each s As String In dialog.FileNames
-                dateiname = Convert.ToString(s)
+            For Each dateiname As String In dialog.FileNames
                 If explode_end(".", dateiname) = "html" Then
                     Dim dateiname_include As String = System.IO.Path.GetFileName(dateiname)
-                    dateiname_include = CType(explode_vorend(".", dateiname_include), String)
+                    dateiname_include = explode_vorend(".", dateiname_include)
                     MsgBox(postupload_url)
                     Try
                         Dim worked As Boolean
-                        worked = CType(POST_Upload(dateiname, postupload_url, "content/" & dateiname_include & ".html", False), Boolean)
+                        worked = POST_Upload(dateiname, postupload_url, "content/" & dateiname_include & ".html", False)
                         If worked = False Then
                             MsgBox(last_error)
                         End If
@@ -167,7 +162,7 @@ Public Class frm_inhalte
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         If TextBox2.Text <> "" And ComboBox1.Text <> "" Then
             Dim file_name As String = ComboBox1.Text
-            file_name = CType(ReplaceBreaks(file_name), String)
+            file_name = ReplaceBreaks(file_name)
             ' The page name becomes part of a local path, so it must resolve inside the data
             ' folder.
             If Not PathInFolder(AppPath & "\data", file_name & ".txt") Then
@@ -180,7 +175,7 @@ Public Class frm_inhalte
             My.Computer.FileSystem.WriteAllText(file_path, TextBox2.Text, False, System.Text.Encoding.Default)
             Try
                 Dim worked As Boolean
-                worked = CType(POST_Upload(file_path, postupload_url, "content/" & file_name & ".txt", False), Boolean)
+                worked = POST_Upload(file_path, postupload_url, "content/" & file_name & ".txt", False)
                 If worked = False Then
                     MsgBox(last_error)
                 End If
@@ -199,7 +194,7 @@ Public Class frm_inhalte
         Dim msgB_res As Integer
         Dim file_name As String
         file_name = ComboBox1.Text
-        file_name = CType(ReplaceBreaks(file_name), String)
+        file_name = ReplaceBreaks(file_name)
         If file_name <> "" Then
             msgB_res = MsgBox("Möchten Sie die Seite wirklich löschen?" & vbNewLine & "Wichtige Dokumente könnten verloren gehen! (Backups werden als *.bak gespeichert)", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Seite löschen")
             If msgB_res = MsgBoxResult.Yes Then
@@ -209,13 +204,13 @@ Public Class frm_inhalte
                     Dim worked As Boolean
                     ' The page is deleted first and its title file second. A failure on the title
                     ' file is ignored.
-                    worked = CType(FTP_Delete(ftp_domain, ftp_user, CType(DeCrypt_psw(ftp_psw), String), ftp_path & "/content/" & file_name), Boolean)
+                    worked = FTP_Delete(ftp_domain, ftp_user, DeCrypt_psw(ftp_psw), ftp_path & "/content/" & file_name)
                     If worked = True Then ComboBox1.Items.RemoveAt(ComboBox1.SelectedIndex)
                 Catch ex As Exception
                     MsgBox("Ein Fehler ist beim Verbinden aufgetreten.. Versuchen Sie es noch einmal.", MsgBoxStyle.Critical, "FEHLER!")
                 End Try
                 Try
-                    FTP_Delete(ftp_domain, ftp_user, CType(DeCrypt_psw(ftp_psw), String), ftp_path & "/content/" & file_name & ".txt")
+                    FTP_Delete(ftp_domain, ftp_user, DeCrypt_psw(ftp_psw), ftp_path & "/content/" & file_name & ".txt")
                 Catch ex As Exception
                 End Try
             End If
@@ -259,8 +254,8 @@ Public Class frm_inhalte
                 If Pfad <> "" Then
                     Try
                         If System.IO.File.Exists(Pfad & "\prefs.js") Then
-                            Dim prefs_js As String = CType(TXT_read(Pfad & "\prefs.js"), String)
-                            prefs_js = CType(PrefFF("""editor.lastFileLocation.html""", """" & filepath.Replace("\", "\\") & """", prefs_js), String)
+                            Dim prefs_js As String = TXT_read(Pfad & "\prefs.js")
+                            prefs_js = PrefFF("""editor.lastFileLocation.html""", """" & filepath.Replace("\", "\\") & """", prefs_js)
                             TXT_write(Pfad & "\prefs.js", prefs_js)
                         End If
                     Catch ex As Exception
@@ -291,7 +286,7 @@ Public Class frm_inhalte
                 ' time, so only later saves are uploaded.
                 If System.IO.File.Exists(filepath & "\" & ComboBox1.Text) Then
                     Timer_checkfile.Tag = filepath & "\" & ComboBox1.Text
-                    last_filetime = GetTimestamp(System.IO.File.GetLastWriteTime(CType(Timer_checkfile.Tag, String)))
+                    last_filetime = GetTimestamp(System.IO.File.GetLastWriteTime(Timer_checkfile.Tag))
                     Timer_checkfile.Enabled = True
                 End If
             Else
@@ -377,11 +372,11 @@ Public Class frm_inhalte
 
                 ' Bild laden
                 Dim image_fromFile As System.Drawing.Image
-                Dim filename As String = CType(ReplaceForWeb(CType(explode_vorend(".", System.IO.Path.GetFileName(CType(GetTimestamp(Date.Now), String) & image_name)), String)), String)
+                Dim filename As String = ReplaceForWeb(explode_vorend(".", System.IO.Path.GetFileName(GetTimestamp(Date.Now) & image_name)))
 
                 image_fromFile = System.Drawing.Image.FromFile(image_name)
                 mkdir_r(AppPath & "\data")
-                Dim PicFile As String = AppPath & "\data\" & filename & "_" & CType(GetTimestamp(Date.Now), String) & ".jpg"
+                Dim PicFile As String = AppPath & "\data\" & filename & "_" & GetTimestamp(Date.Now) & ".jpg"
 
                 Dim new_size As Integer = 0
                 ' The size is taken from the digits in the ComboBox4 item text. Renaming those
@@ -423,8 +418,8 @@ Public Class frm_inhalte
                 ' Neues Bild hochladen
                 Try
                     Dim worked As Boolean
-                    Dim filename_neu As String = filename & "_" & CType(GetTimestamp(Date.Now), String) & ".jpg"
-                    worked = CType(POST_Upload(PicFile, postupload_url, "content/b/" & filename_neu, False), Boolean)
+                    Dim filename_neu As String = filename & "_" & GetTimestamp(Date.Now) & ".jpg"
+                    worked = POST_Upload(PicFile, postupload_url, "content/b/" & filename_neu, False)
                     If worked = False Then
                         MsgBox(last_error)
                     End If
@@ -460,9 +455,7 @@ Public Class frm_inhalte
             dialog.Title = "Wähle deine Bilder aus"
             dialog.Multiselect = True
             If dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim path As String
-                For Each s As String In dialog.FileNames
-                    path = Convert.ToString(s)
+                For Each path As String In dialog.FileNames
                     checkImage(path)
                 Next
             End If
@@ -492,25 +485,23 @@ Public Class frm_inhalte
 
             dialog.Multiselect = True
             If dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim dateiname As String
-                For Each st As String In dialog.FileNames
-                    dateiname = Convert.ToString(st)
+                For Each dateiname As String In dialog.FileNames
                     Me.Enabled = False
 
                     ' The upload name is the file's base name plus "_" and a timestamp before the
                     ' extension. For example, "Plan.pdf" becomes "Plan_<timestamp>.pdf" after
                     ' ReplaceForWeb.
-                    Dim hochend_name As String = CType(ReplaceForWeb(CType(explode_vorend(".", System.IO.Path.GetFileName(dateiname)) & "_" & GetTimestamp(Date.Now), String)) & "." & explode_end(".", dateiname), String)
+                    Dim hochend_name As String = ReplaceForWeb(explode_vorend(".", System.IO.Path.GetFileName(dateiname)) & "_" & GetTimestamp(Date.Now)) & "." & explode_end(".", dateiname)
 
                     'Upload files
                     Try
                         Dim worked As Boolean
-                        worked = CType(POST_Upload(dateiname, postupload_url, "content/b/" & hochend_name, False), Boolean)
+                        worked = POST_Upload(dateiname, postupload_url, "content/b/" & hochend_name, False)
                         If worked = False Then
                             MsgBox(last_error)
                         End If
                         frm_inhalte_Load("", Nothing)
-                        Label11.Text = CType(ReadServerSize(True), String)
+                        Label11.Text = ReadServerSize(True)
                         Me.Refresh()
                         ListImg.Text = hochend_name
                     Catch
@@ -536,11 +527,9 @@ Public Class frm_inhalte
     End Sub
 
     Private Sub ListImg_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListImg.SelectedIndexChanged
-        Dim file_text As String = ListImg.Text
-        file_text = CType(ReplaceBreaks(file_text), String)
         ' TextBox1 gets the full web address, and TextBox7 the path relative to the domain.
         TextBox1.Text = "http://" & user_domain & user_domainpath & "/content/b/" & ListImg.Text
-        TextBox7.Text = CType(user_domainpath & "/content/b/" & ListImg.Text, String)
+        TextBox7.Text = user_domainpath & "/content/b/" & ListImg.Text
         ButtonBausteine.Enabled = True
         Button2.Enabled = True
         ButtonErsetzen.Enabled = True
@@ -550,14 +539,14 @@ Public Class frm_inhalte
         Dim msgB_res As Integer
         Dim file_name As String
         file_name = ListImg.Text
-        file_name = CType(ReplaceBreaks(file_name), String)
+        file_name = ReplaceBreaks(file_name)
         If file_name <> "" Then
             msgB_res = MsgBox("Möchten Sie die Datei wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Bild löschen")
             If msgB_res = MsgBoxResult.Yes Then
                 Try
                     Dim worked As Boolean
                     ' The list item is removed only when the FTP delete reports success.
-                    worked = CType(FTP_Delete(ftp_domain, ftp_user, CType(DeCrypt_psw(ftp_psw), String), ftp_path & "/content/b/" & file_name), Boolean)
+                    worked = FTP_Delete(ftp_domain, ftp_user, DeCrypt_psw(ftp_psw), ftp_path & "/content/b/" & file_name)
                     If worked = True Then ListImg.Items.RemoveAt(ListImg.SelectedIndex)
                 Catch ex As Exception
                     MsgBox("Ein Fehler ist beim Verbinden aufgetreten.. Versuchen Sie es noch einmal.", MsgBoxStyle.Critical, "FEHLER!")
@@ -598,7 +587,7 @@ Public Class frm_inhalte
             ' Setting TextBox3 and TextBox4 fires their TextChanged handlers, which enable
             ' Button5. It is switched off again below, after the fields are filled, so merely
             ' loading an entry does not count as an edit.
-            TextBox4.Text = CType(ComboMenu_1a.Items(ComboMenu_1.SelectedIndex), String)
+            TextBox4.Text = ComboMenu_1a.Items(ComboMenu_1.SelectedIndex)
             TextBox3.Enabled = True
             TextBox4.Enabled = True
             Button5.Enabled = False
@@ -610,7 +599,7 @@ Public Class frm_inhalte
             Dim content As String
             Try
                 ' The submenu is requested by the URL-encoded URL of the selected main entry.
-                content = OpenURL("http://" & user_domain & user_domainpath & "/awk.php?mode=menu&menu=" & UrlEncode(CType(ComboMenu_1a.Items(ComboMenu_1.SelectedIndex), String)))
+                content = OpenURL("http://" & user_domain & user_domainpath & "/awk.php?mode=menu&menu=" & UrlEncode(ComboMenu_1a.Items(ComboMenu_1.SelectedIndex)))
             Catch ex As Exception
                 content = ""
             End Try
@@ -622,7 +611,7 @@ Public Class frm_inhalte
                     If Len(get_lines(l)) > 3 Then
                         Dim linecontent As String
                         Dim linecontent_ar As Array
-                        linecontent = CType(ReplaceBreaks(get_lines(l)), String)
+                        linecontent = ReplaceBreaks(get_lines(l))
                         If InStr(linecontent, "|") > 0 Then
                             linecontent_ar = linecontent.Split("|")
                             ComboMenu_2a.Items.Add(UrlDecode(linecontent_ar(1)))
@@ -653,15 +642,15 @@ Public Class frm_inhalte
         If ComboMenu_1.Text <> "Neuer Menüpunkt" And ComboMenu_1.Text <> "" Then
             ' An existing entry is edited in place before the file is built. A new entry is
             ' appended after the loop instead.
-            ComboMenu_1a.Items.Item(ComboMenu_1.SelectedIndex) = CType(TextBox4.Text, String)
-            ComboMenu_1.Items.Item(ComboMenu_1.SelectedIndex) = CType(TextBox3.Text, String)
+            ComboMenu_1a.Items.Item(ComboMenu_1.SelectedIndex) = TextBox4.Text
+            ComboMenu_1.Items.Item(ComboMenu_1.SelectedIndex) = TextBox3.Text
         End If
         ' The last two items of ComboMenu_1 are the separator and "Neuer Menüpunkt", so the loop
         ' stops at Count - 3. For example, with 5 items it writes indexes 0 to 2.
         For l As Integer = 0 To ComboMenu_1.Items.Count - 3
             ' Each line has the form "text|url", the same format the load code splits on "|".
             ' ComboMenu_1 and ComboMenu_1a must stay aligned by index.
-            file_content = CType(file_content & ComboMenu_1.Items(l) & "|" & ComboMenu_1a.Items(l) & vbNewLine, String)
+            file_content = file_content & ComboMenu_1.Items(l) & "|" & ComboMenu_1a.Items(l) & vbNewLine
         Next
         If ComboMenu_1.Text = "Neuer Menüpunkt" Then
             file_content = file_content & TextBox3.Text & "|" & TextBox4.Text & vbNewLine
@@ -670,7 +659,7 @@ Public Class frm_inhalte
         My.Computer.FileSystem.WriteAllText(file_path, file_content, False, System.Text.Encoding.Default)
         Try
             Dim worked As Boolean
-            worked = CType(POST_Upload(file_path, postupload_url, "menu/menu.dat", False), Boolean)
+            worked = POST_Upload(file_path, postupload_url, "menu/menu.dat", False)
             If worked = False Then
                 MsgBox(last_error)
             End If
@@ -703,7 +692,7 @@ Public Class frm_inhalte
             TextBox5.Text = ComboMenu_2.Text
             ' Setting TextBox5 and TextBox6 enables Button9 through TextChanged. It is disabled
             ' again on the next lines, so selecting an entry alone leaves nothing to save.
-            TextBox6.Text = CType(ComboMenu_2a.Items(ComboMenu_2.SelectedIndex), String)
+            TextBox6.Text = ComboMenu_2a.Items(ComboMenu_2.SelectedIndex)
             TextBox5.Enabled = True
             TextBox6.Enabled = True
             Button9.Enabled = False
@@ -729,20 +718,20 @@ Public Class frm_inhalte
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         If ComboMenu_1.Text <> "" Then
             ' The main entry's URL becomes a file name, so it must resolve inside the data folder.
-            If Not PathInFolder(AppPath & "\data", CType(ComboMenu_1a.Items(ComboMenu_1.SelectedIndex) & ".dst", String)) Then
+            If Not PathInFolder(AppPath & "\data", ComboMenu_1a.Items(ComboMenu_1.SelectedIndex) & ".dst") Then
                 MsgBox("Ungültiger Dateiname!", MsgBoxStyle.Critical, "Fehler!")
                 Exit Sub
             End If
             ' The submenu file is named after the main entry's URL, both locally and under "menu/"
             ' on the server.
-            Dim file_path As String = CType(AppPath & "\data\" & ComboMenu_1a.Items(ComboMenu_1.SelectedIndex) & ".dst", String)
+            Dim file_path As String = AppPath & "\data\" & ComboMenu_1a.Items(ComboMenu_1.SelectedIndex) & ".dst"
             Dim file_content As String = ""
             If ComboMenu_2.Text <> "Neuer Menüpunkt" And ComboMenu_2.Text <> "" Then
-                ComboMenu_2a.Items.Item(ComboMenu_2.SelectedIndex) = CType(TextBox6.Text, String)
-                ComboMenu_2.Items.Item(ComboMenu_2.SelectedIndex) = CType(TextBox5.Text, String)
+                ComboMenu_2a.Items.Item(ComboMenu_2.SelectedIndex) = TextBox6.Text
+                ComboMenu_2.Items.Item(ComboMenu_2.SelectedIndex) = TextBox5.Text
             End If
             For l As Integer = 0 To ComboMenu_2.Items.Count - 3
-                file_content = CType(file_content & ComboMenu_2.Items(l) & "|" & ComboMenu_2a.Items(l) & vbNewLine, String)
+                file_content = file_content & ComboMenu_2.Items(l) & "|" & ComboMenu_2a.Items(l) & vbNewLine
             Next
             If ComboMenu_2.Text = "Neuer Menüpunkt" Then
                 file_content = file_content & TextBox5.Text & "|" & TextBox6.Text & vbNewLine
@@ -750,7 +739,7 @@ Public Class frm_inhalte
             My.Computer.FileSystem.WriteAllText(file_path, file_content, False, System.Text.Encoding.Default)
             Try
                 Dim worked As Boolean
-                worked = CType(POST_Upload(file_path, postupload_url, CType("menu/" & ComboMenu_1a.Items(ComboMenu_1.SelectedIndex) & ".dst", String), False), Boolean)
+                worked = POST_Upload(file_path, postupload_url, "menu/" & ComboMenu_1a.Items(ComboMenu_1.SelectedIndex) & ".dst", False)
                 If worked = False Then
                     MsgBox(last_error)
                 End If
@@ -850,7 +839,7 @@ Public Class frm_inhalte
     Private Sub Timer_checkfile_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_checkfile.Tick
 
         Dim file_check_timestamp As String = "0"
-        If System.IO.File.Exists(CType(Timer_checkfile.Tag, String)) Then file_check_timestamp = CType(GetTimestamp(System.IO.File.GetLastWriteTime(CType(Timer_checkfile.Tag, String))), String)
+        If System.IO.File.Exists(Timer_checkfile.Tag) Then file_check_timestamp = GetTimestamp(System.IO.File.GetLastWriteTime(Timer_checkfile.Tag))
         ' The upload runs only when the write time is newer than the baseline taken when the
         ' editor was started. A missing file gives "0" and never triggers.
         If last_filetime < CDbl(file_check_timestamp) Then
@@ -869,11 +858,11 @@ Public Class frm_inhalte
             If msgB_res = MsgBoxResult.Yes Then
                 Dim file_text As String = Convert.ToString(Timer_checkfile.Tag)
                 If explode_end(".", file_text) = "html" Then
-                    Dim file_name As String = CType(explode_end("\", file_text), String)
-                    file_name = CType(explode_vorend(".", file_name), String)
+                    Dim file_name As String = explode_end("\", file_text)
+                    file_name = explode_vorend(".", file_name)
                     Try
                         Dim worked As Boolean
-                        worked = CType(POST_Upload(file_text, postupload_url, "content/" & file_name & ".html", False), Boolean)
+                        worked = POST_Upload(file_text, postupload_url, "content/" & file_name & ".html", False)
                         If worked = False Then
                             MsgBox(last_error)
                         End If
@@ -975,9 +964,7 @@ Public Class frm_inhalte
 
         replace_file.Multiselect = True
         If replace_file.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim dateiname As String
-            For Each st As String In replace_file.FileNames
-                dateiname = Convert.ToString(st)
+            For Each dateiname As String In replace_file.FileNames
                 If file_name <> "" Then
 
                     Try
@@ -985,12 +972,12 @@ Public Class frm_inhalte
                         ' The chosen file is uploaded under the existing server name and replaces
                         ' it. With several files chosen, each overwrites the same name and the
                         ' last one remains.
-                        worked = CType(POST_Upload(dateiname, postupload_url, "content/b/" & file_name, False), Boolean)
+                        worked = POST_Upload(dateiname, postupload_url, "content/b/" & file_name, False)
                         If worked = False Then
                             MsgBox(last_error)
                         End If
                         frm_inhalte_Load("", Nothing)
-                        Label11.Text = CType(ReadServerSize(True), String)
+                        Label11.Text = ReadServerSize(True)
                         Me.Refresh()
                     Catch
                         Me.Enabled = True

@@ -141,8 +141,7 @@ Public Class frm_links
                 answer = MsgBox("Möchten Sie die Datei wirklich löschen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Nachricht löschen")
                 If answer = MsgBoxResult.Yes Then
                     Try
-                        Dim loesch As Boolean
-                        loesch = FTP_Delete(ftp_domain, ftp_user, DeCrypt_psw(ftp_psw), ftp_path & "/quicklinks/" & current_link)
+                        FTP_Delete(ftp_domain, ftp_user, DeCrypt_psw(ftp_psw), ftp_path & "/quicklinks/" & current_link)
 
                     Catch
                         MsgBox("Ein Fehler ist beim Löschen aufgereten!", MsgBoxStyle.Critical, "Error")

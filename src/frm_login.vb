@@ -38,8 +38,8 @@ Public Class frm_login
 
                 ' # # # # Settings | Sichern # # # # \\
                 mkdir_r(AppPath & "\data")
-                Dim zwi As String = WriteIniFile(AppPath & "\settings.ini", "settings", "user_domain", user_domain)
-                Dim zwi2 As String = WriteIniFile(AppPath & "\settings.ini", "settings", "user_name", user_name)
+                WriteIniFile(AppPath & "\settings.ini", "settings", "user_domain", user_domain)
+                WriteIniFile(AppPath & "\settings.ini", "settings", "user_name", user_name)
 
                 Try
                     zwtext = OpenURL("http://" & user_domain & user_domainpath & "/awk.php?mode=chk_version&version=" & My.Application.Info.Version.ToString)
@@ -64,13 +64,11 @@ Public Class frm_login
                 Me.Close()
 
             Else
-                Dim vbres As Integer
-                vbres = MsgBox("Es konnte keine Verbindung hergestellt werden." & vbNewLine & awk_addr & " ist nicht erreichbar!" & vbNewLine & vbNewLine & "Bitte prüfen Sie ihre Internetverbindung!" & vbNewLine & "Sollte alles in Ordnung sein, dann gibt es eine Störung.", MsgBoxStyle.Critical, "Verbindungsfehler!")
+                MsgBox("Es konnte keine Verbindung hergestellt werden." & vbNewLine & awk_addr & " ist nicht erreichbar!" & vbNewLine & vbNewLine & "Bitte prüfen Sie ihre Internetverbindung!" & vbNewLine & "Sollte alles in Ordnung sein, dann gibt es eine Störung.", MsgBoxStyle.Critical, "Verbindungsfehler!")
                 End
             End If
         Else
-            Dim vbres As Integer
-            vbres = MsgBox("Falsche Logindaten!" & vbNewLine & "Bitte überprüfe Domain, Benutzer und Passwort.", MsgBoxStyle.Exclamation, "Login fehlgeschlagen!")
+            MsgBox("Falsche Logindaten!" & vbNewLine & "Bitte überprüfe Domain, Benutzer und Passwort.", MsgBoxStyle.Exclamation, "Login fehlgeschlagen!")
         End If
     End Sub
 

@@ -586,11 +586,9 @@ Public Class frm_serverset
         End If
 
         If ini_page_gb_psw.ForeColor = Color.Blue Then
-            Dim grr As String
             Try
-                grr = OpenURL("http://" & awk_addr & "/post.php?mode=new_gbpsw&id=" & user_id & "&psw=" & UrlEncode(ini_page_gb_psw.Text))
+                OpenURL("http://" & awk_addr & "/post.php?mode=new_gbpsw&id=" & user_id & "&psw=" & UrlEncode(ini_page_gb_psw.Text))
             Catch
-                grr = ""
             End Try
 
             ini = write_ini(ini, "page_gb_psw", ini_page_gb_psw.Text)
