@@ -30,13 +30,13 @@ Partial Class frm_colors
         Me.col_White = New System.Windows.Forms.Label
         Me.col_Yellow = New System.Windows.Forms.Label
         Me.col_Gold = New System.Windows.Forms.Label
-        Me.col_DarkOrange = New System.Windows.Forms.Label
+        Me.col_Orange = New System.Windows.Forms.Label
         Me.col_Red = New System.Windows.Forms.Label
         Me.col_Plum = New System.Windows.Forms.Label
         Me.col_Blue = New System.Windows.Forms.Label
         Me.col_Cyan = New System.Windows.Forms.Label
         Me.col_Lime = New System.Windows.Forms.Label
-        Me.col_ForestGreen = New System.Windows.Forms.Label
+        Me.col_Green = New System.Windows.Forms.Label
         Me.SuspendLayout()
         '
         'Label1
@@ -131,17 +131,17 @@ Partial Class frm_colors
         Me.col_Gold.TabIndex = 8
         Me.col_Gold.Text = "  "
         '
-        'col_DarkOrange
+        'col_Orange
         '
-        Me.col_DarkOrange.AutoSize = True
-        Me.col_DarkOrange.BackColor = System.Drawing.Color.Orange
-        Me.col_DarkOrange.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.col_DarkOrange.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.col_DarkOrange.Location = New System.Drawing.Point(145, 42)
-        Me.col_DarkOrange.Name = "col_DarkOrange"
-        Me.col_DarkOrange.Size = New System.Drawing.Size(15, 15)
-        Me.col_DarkOrange.TabIndex = 9
-        Me.col_DarkOrange.Text = "  "
+        Me.col_Orange.AutoSize = True
+        Me.col_Orange.BackColor = System.Drawing.Color.Orange
+        Me.col_Orange.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.col_Orange.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.col_Orange.Location = New System.Drawing.Point(145, 42)
+        Me.col_Orange.Name = "col_Orange"
+        Me.col_Orange.Size = New System.Drawing.Size(15, 15)
+        Me.col_Orange.TabIndex = 9
+        Me.col_Orange.Text = "  "
         '
         'col_Red
         '
@@ -203,17 +203,17 @@ Partial Class frm_colors
         Me.col_Lime.TabIndex = 14
         Me.col_Lime.Text = "  "
         '
-        'col_ForestGreen
+        'col_Green
         '
-        Me.col_ForestGreen.AutoSize = True
-        Me.col_ForestGreen.BackColor = System.Drawing.Color.Green
-        Me.col_ForestGreen.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.col_ForestGreen.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.col_ForestGreen.Location = New System.Drawing.Point(271, 42)
-        Me.col_ForestGreen.Name = "col_ForestGreen"
-        Me.col_ForestGreen.Size = New System.Drawing.Size(15, 15)
-        Me.col_ForestGreen.TabIndex = 15
-        Me.col_ForestGreen.Text = "  "
+        Me.col_Green.AutoSize = True
+        Me.col_Green.BackColor = System.Drawing.Color.Green
+        Me.col_Green.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.col_Green.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.col_Green.Location = New System.Drawing.Point(271, 42)
+        Me.col_Green.Name = "col_Green"
+        Me.col_Green.Size = New System.Drawing.Size(15, 15)
+        Me.col_Green.TabIndex = 15
+        Me.col_Green.Text = "  "
         '
         'frm_colors
         '
@@ -221,13 +221,13 @@ Partial Class frm_colors
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackgroundImage = My.Resources.Resources.bg
         Me.ClientSize = New System.Drawing.Size(294, 64)
-        Me.Controls.Add(Me.col_ForestGreen)
+        Me.Controls.Add(Me.col_Green)
         Me.Controls.Add(Me.col_Lime)
         Me.Controls.Add(Me.col_Cyan)
         Me.Controls.Add(Me.col_Blue)
         Me.Controls.Add(Me.col_Plum)
         Me.Controls.Add(Me.col_Red)
-        Me.Controls.Add(Me.col_DarkOrange)
+        Me.Controls.Add(Me.col_Orange)
         Me.Controls.Add(Me.col_Gold)
         Me.Controls.Add(Me.col_Yellow)
         Me.Controls.Add(Me.col_White)
@@ -253,11 +253,11 @@ Partial Class frm_colors
     Friend WithEvents col_White As System.Windows.Forms.Label
     Friend WithEvents col_Yellow As System.Windows.Forms.Label
     Friend WithEvents col_Gold As System.Windows.Forms.Label
-    Friend WithEvents col_DarkOrange As System.Windows.Forms.Label
+    Friend WithEvents col_Orange As System.Windows.Forms.Label
     Friend WithEvents col_Red As System.Windows.Forms.Label
     Friend WithEvents col_Plum As System.Windows.Forms.Label
     Friend WithEvents col_Blue As System.Windows.Forms.Label
     Friend WithEvents col_Cyan As System.Windows.Forms.Label
     Friend WithEvents col_Lime As System.Windows.Forms.Label
-    Friend WithEvents col_ForestGreen As System.Windows.Forms.Label
+    Friend WithEvents col_Green As System.Windows.Forms.Label
 End Class

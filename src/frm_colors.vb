@@ -41,11 +41,7 @@ Public Class frm_colors
         Me.Close()
     End Sub
 
-    ''' <summary>
-    ''' Stores Orange, not DarkOrange, to match the swatch's BackColor; keep each handler equal to
-    ''' its swatch, not its control name.
-    ''' </summary>
-    Private Sub col_DarkOrange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles col_DarkOrange.Click
+    Private Sub col_Orange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles col_Orange.Click
         variabels.color_select = Color.Orange
         Me.Close()
     End Sub
@@ -75,10 +71,7 @@ Public Class frm_colors
         Me.Close()
     End Sub
 
-    ''' <summary>
-    ''' Stores Green, matching the swatch's BackColor rather than the control name.
-    ''' </summary>
-    Private Sub col_ForestGreen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles col_ForestGreen.Click
+    Private Sub col_Green_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles col_Green.Click
         variabels.color_select = Color.Green
         Me.Close()
     End Sub

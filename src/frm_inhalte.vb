@@ -918,7 +918,7 @@ Public Class frm_inhalte
 
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBausteine.Click
+    Private Sub ButtonBausteine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBausteine.Click
         ' The snippet dialog opens only once a file address is shown.
         If TextBox1.Text <> "" Then
             frm_bausteine.ShowDialog()

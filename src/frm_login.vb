@@ -1,5 +1,5 @@
 Public Class frm_login
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_login.Click
+    Private Sub btn_login_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_login.Click
         user_domain = UrlEncode(txt_domain.Text)
         user_name = UrlEncode(txt_user.Text)
         user_psw = EnCrypt_psw(txt_psw.Text)
@@ -117,13 +117,13 @@ Public Class frm_login
 
     Private Sub txt_user_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_user.KeyDown
         If e.KeyCode = Keys.Enter Then
-            Button1_Click(sender, e)
+            btn_login_Click(sender, e)
         End If
     End Sub
 
     Private Sub txt_psw_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_psw.KeyDown
         If e.KeyCode = Keys.Enter Then
-            Button1_Click(sender, e)
+            btn_login_Click(sender, e)
         End If
     End Sub
 
@@ -131,7 +131,7 @@ Public Class frm_login
         MsgBox("AWK - Automatische Webpage Konfig v. " & My.Application.Info.Version.ToString & vbNewLine & " -> Programmiert von Max Beispiel (© 2012)" & vbNewLine & vbNewLine & " - Entwicklung seit 2009 - " & vbNewLine & "Dient zur einfachen Verwaltung von Webseiten & Homepages. Gallerien, Inhalte, Kontakte, Links, Kalender und Aktuelle Ereignisse lassen sich verwalten." & vbNewLine & "Dieses Programm arbeitet mit dem HTML-Editor ´Nvu´ von Mozilla zusammen." & vbNewLine, MsgBoxStyle.Information, "Info")
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim zwtext As String
         Try
             zwtext = OpenURL("http://" & awk_addr & "/dl.php?version=" & My.Application.Info.Version.ToString)

@@ -53,7 +53,7 @@ Partial Class frm_select
         Me.pic_news = New System.Windows.Forms.PictureBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.bot_images = New System.Windows.Forms.Button()
+        Me.btn_images = New System.Windows.Forms.Button()
         Me.pic_images = New System.Windows.Forms.PictureBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
@@ -396,7 +396,7 @@ Partial Class frm_select
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.bot_images)
+        Me.GroupBox2.Controls.Add(Me.btn_images)
         Me.GroupBox2.Controls.Add(Me.pic_images)
         Me.GroupBox2.Controls.Add(Me.Label1)
         Me.GroupBox2.Location = New System.Drawing.Point(10, 24)
@@ -406,14 +406,14 @@ Partial Class frm_select
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Bilder verwalten"
         '
-        'bot_images
+        'btn_images
         '
-        Me.bot_images.Location = New System.Drawing.Point(247, 16)
-        Me.bot_images.Name = "bot_images"
-        Me.bot_images.Size = New System.Drawing.Size(112, 28)
-        Me.bot_images.TabIndex = 4
-        Me.bot_images.Text = "Zu den Bildern"
-        Me.bot_images.UseVisualStyleBackColor = True
+        Me.btn_images.Location = New System.Drawing.Point(247, 16)
+        Me.btn_images.Name = "btn_images"
+        Me.btn_images.Size = New System.Drawing.Size(112, 28)
+        Me.btn_images.TabIndex = 4
+        Me.btn_images.Text = "Zu den Bildern"
+        Me.btn_images.UseVisualStyleBackColor = True
         '
         'pic_images
         '
@@ -533,7 +533,7 @@ Partial Class frm_select
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents pic_news As System.Windows.Forms.PictureBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents bot_images As System.Windows.Forms.Button
+    Friend WithEvents btn_images As System.Windows.Forms.Button
     Friend WithEvents pic_images As System.Windows.Forms.PictureBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox

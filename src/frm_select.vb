@@ -77,7 +77,7 @@ Public Class frm_select
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bot_images.Click
+    Private Sub btn_images_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_images.Click
         ' Wenn Angeklickt > Fenster Ausblenden und Neues fenster später einblenden:
         If pic_images.Enabled = True Then
             frm_images.Show()
@@ -166,7 +166,7 @@ Public Class frm_select
         End If
     End Sub
 
-    Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pic_links.Click
+    Private Sub pic_links_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pic_links.Click
 
     End Sub
 

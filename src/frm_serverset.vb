@@ -725,7 +725,7 @@ Public Class frm_serverset
         End If
     End Sub
 
-    Private Sub page_autocontent_site_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ini_page_autocontent_site.SelectedIndexChanged
+    Private Sub ini_page_autocontent_site_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ini_page_autocontent_site.SelectedIndexChanged
         ' The edit of the page shown so far is kept in ini, so it is neither lost nor saved stale.
         If autocontent_site <> "" And ini_page_autocontent_siteset.Text <> read_ini(ini, "page_autocontent_" & autocontent_site) Then ini = write_ini(ini, "page_autocontent_" & autocontent_site, ini_page_autocontent_siteset.Text)
         autocontent_site = sender.text
@@ -752,7 +752,7 @@ Public Class frm_serverset
         ini_page_kalender_X.Text = read_ini(ini, "page_kalender_" & sender.text)
     End Sub
 
-    Private Sub page_kalender_X_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ini_page_kalender_X.TextChanged
+    Private Sub ini_page_kalender_X_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ini_page_kalender_X.TextChanged
         If start = True Then
             sender.ForeColor = Color.Blue
             geaendert = True

@@ -14,7 +14,7 @@ Public Class GalleryTests
     <Fact>
     Public Sub ListsAlbumsAndShowsAnImage()
         Using app As New Program()
-            app.Open("bot_images", "frm_images")
+            app.Open("btn_images", "frm_images")
             Assert.Contains("urlaub", app.Items("frm_images", "ListAlben"))
             app.Choose("frm_images", "ListAlben", "urlaub")
             Assert.Equal({"strand.jpg"}, app.Items("frm_images", "ListImages"))
@@ -28,7 +28,7 @@ Public Class GalleryTests
     <Fact>
     Public Sub MakesAnAlbumUploadsTwoImagesAndDeletesOne()
         Using app As New Program()
-            app.Open("bot_images", "frm_images")
+            app.Open("btn_images", "frm_images")
             app.SetText("frm_images", "TextBox_Album", "Sommer Fest")
             app.Click("frm_images", "Button_NewAlbum")
             Assert.Contains("Sommer_Fest", app.Items("frm_images", "ListAlben"))
@@ -54,7 +54,7 @@ Public Class GalleryTests
     Public Sub DeletesAnEmptyAlbumAndRefusesOneWithImages()
         Directory.CreateDirectory(Path.Combine(Program.Site, "gallery", "leer"))
         Using app As New Program()
-            app.Open("bot_images", "frm_images")
+            app.Open("btn_images", "frm_images")
             app.Choose("frm_images", "ListAlben", "urlaub")
             app.Click("frm_images", "Button_DelAlbum")
             app.Box(DialogResult.Yes)
@@ -74,7 +74,7 @@ Public Class GalleryTests
     <Fact>
     Public Sub UploadWithoutAnAlbumSendsNothing()
         Using app As New Program()
-            app.Open("bot_images", "frm_images")
+            app.Open("btn_images", "frm_images")
             app.Click("frm_images", "Button_Upload")
             Assert.StartsWith("Kein Album", app.Box())
             app.Idle()

@@ -29,7 +29,7 @@ Public Class LoginTests
             Program.WaitFor(Function() app.Form("frm_select") IsNot Nothing)
             Assert.False(app.Read(Function() CType(app.Ctl("frm_select", "pic_images"), Control).Enabled))
             Assert.True(app.Read(Function() CType(app.Ctl("frm_select", "pic_links"), Control).Enabled))
-            app.Click("frm_select", "bot_images")
+            app.Click("frm_select", "btn_images")
             Assert.StartsWith("Gesperrt!: Diese Funktion ist in Ihrer Programm-Version gesperrt!", app.Box())
             Assert.Null(app.Form("frm_images"))
         End Using
