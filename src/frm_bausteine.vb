@@ -79,7 +79,7 @@ Public Class frm_bausteine
         End If
         ' Setting Url loads the page asynchronously, so the document is not ready when this
         ' returns.
-        WebBrowser1.Url = New System.Uri("http://" & awk_addr & "/post.php?mode=bausteine&action=" & action & ver & "&versuch=" & intver & "&linktext=" & UrlEncode(TextBox1.Text.ToString) & "&datei=" & UrlEncode(frm_inhalte.TextBox1.Text.ToString))
+        WebBrowser1.Url = New System.Uri("http://" & awk_addr & "/post.php?mode=bausteine&action=" & action & ver & "&versuch=" & intver & "&linktext=" & UrlEncode(TextBox1.Text) & "&datei=" & UrlEncode(frm_inhalte.TextBox1.Text))
         Return True
     End Function
 
