@@ -58,9 +58,27 @@ case "$1" in
         display_up
         stubs_up
         status=0
-        LD_PRELOAD="$BIN/libopen-url.so" mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow "${@:2}" | tee "$AWK_WORK.test.log" || status=$?
-        # The runner's totals as a plain closing line, failures included.
-        sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/echo "tests: $((\1-\2-\3)) passed, $((\2+\3)) failed"/p' "$AWK_WORK.test.log" | sh
+        log=$AWK_WORK.test.log
+        LD_PRELOAD="$BIN/libopen-url.so" mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow -diagnostics "${@:2}" > "$log" 2>&1 &
+        runner=$!
+        tail -n +1 -f --pid=$runner "$log" &
+        # Mono now and then hangs unloading the tests' app domain once the last test has finished
+        # (its timer thread dies of the unload's thread abort); all results are out by then.
+        until ! kill -0 $runner 2>/dev/null || grep -q "Finished:" "$log"; do sleep 1; done
+        for i in $(seq 60); do kill -0 $runner 2>/dev/null || break; sleep 1; done
+        kill -9 $runner 2>/dev/null && echo "runner hung after the last test; stopped"
+        wait $runner 2>/dev/null || status=$?
+        sleep 1
+        # The runner's totals as a plain closing line, failures included; where it hung, the count
+        # it found and its [FAIL] lines.
+        if grep -q "Total: " "$log"; then
+            sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\).*/echo "tests: $((\1-\2-\3)) passed, $((\2+\3)) failed"/p' "$log" | sh
+        elif grep -q "Finished:" "$log"; then
+            found=$(sed -n 's/.*Discovered: .*(found \([0-9]*\) .*/\1/p' "$log")
+            failed=$(grep -c "\[FAIL\]" "$log" || true)
+            echo "tests: $((found-failed)) passed, $failed failed"
+            status=$((failed > 0))
+        fi
         exit $status ;;
     *) echo "usage: ./run.sh build | start | test" >&2; exit 2 ;;
 esac
