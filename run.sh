@@ -62,13 +62,14 @@ case "$1" in
         LD_PRELOAD="$BIN/libopen-url.so" mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow -diagnostics "${@:2}" > "$log" 2>&1 &
         runner=$!
         tail -n +1 -f --pid=$runner "$log" &
+        tailer=$!
         # Mono now and then hangs unloading the tests' app domain once the last test has finished
         # (its timer thread dies of the unload's thread abort); all results are out by then.
         until ! kill -0 $runner 2>/dev/null || grep -q "Finished:" "$log"; do sleep 1; done
         for i in $(seq 60); do kill -0 $runner 2>/dev/null || break; sleep 1; done
         kill -9 $runner 2>/dev/null && echo "runner hung after the last test; stopped"
         wait $runner 2>/dev/null || status=$?
-        sleep 1
+        wait $tailer
         # The runner's totals as a plain closing line, failures included; where it hung, the count
         # it found and its [FAIL] lines.
         if grep -q "Total: " "$log"; then
