@@ -37,7 +37,7 @@ stubs_up() {
 # Without a display, the program gets a virtual one (Xvfb).
 display_up() {
     if [ -z "$DISPLAY" ]; then
-        Xvfb :97 -screen 0 1280x1024x24 > /dev/null 2>&1 &
+        Xvfb :97 -screen 0 1280x1024x24 -noreset > /dev/null 2>&1 &
         XVFB_PID=$!
         export DISPLAY=:97
         echo "virtual display $DISPLAY"
@@ -59,6 +59,7 @@ case "$1" in
         stubs_up
         status=0
         log=$AWK_WORK.test.log
+        : > "$log"
         LD_PRELOAD="$BIN/libopen-url.so" mono tests/bin/Release/xunit.console.exe tests/bin/Release/AutomatikWebpageKonfig.Tests.dll -parallel none -noshadow -diagnostics "${@:2}" > "$log" 2>&1 &
         runner=$!
         tail -n +1 -f --pid=$runner "$log" &
